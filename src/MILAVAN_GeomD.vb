@@ -18,6 +18,32 @@ Public Class MILAVAN_GeomD
         AddHandler Load, AddressOf MILAVAN_GeomD_Load
     End Sub
     ' ----------------------------------------------------------------------
+    Private Sub MILAVAN_GeomD_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' The sketch is drawn up to x 940 and y 80, and Paint copies it to 10,265.
+        ObszarRysowania = New Bitmap(940, 85)
+        Pisak1 = New Pen(Color.Black, 3) : Pisak2 = New Pen(Color.Blue, 2)
+        Pisak3 = New Pen(Color.Black, 6) : Pisak6 = New Pen(Color.DarkGray, 3)
+        Cyfry = New Font("Arial", 9)
+        InicjujObszar()
+        For k As Integer = 1 To 8
+            IlePrzes(k) = Controls.Find("rbL" & k, True)(0)
+            EtykL(k) = Controls.Find("lblL" & k, True)(0)
+            WartL(k) = Controls.Find("txbL" & k, True)(0)
+        Next
+        Dim T() As String = Teksty_geom()
+        Text = T(0) : Label1.Text = T(1) : Label2.Text = T(2) : btnZmienL.Text = T(3) : btnZmienP.Text = T(4)
+        btnDalej.Image = imlPrzyciski.Images(Jezyk)
+        lblIdent.Text = Ident
+        lblGrub.Text = "t = " & IdentGr & " mm"
+        Czytaj_Geo()
+        For k As Integer = 1 To 8 : WartL(k).Text = Format(L(k), "") : Next
+        Dim n As Integer = Ile_L
+        IlePrzes(n).Checked = True
+        Ile_L = n
+        Pierwsza_Geo()
+        Rysuj_belkeD()
+    End Sub
+    ' ----------------------------------------------------------------------
     Private Sub InicjujObszar()
         objGrafika = Graphics.FromImage(ObszarRysowania)
         objGrafika.Clear(Color.White)
@@ -74,7 +100,7 @@ Public Class MILAVAN_GeomD
         MILAVAN_Wykres.ShowDialog()                                     ' --- Wizualizacja wykresów ---
         ' Tryb_powrotu = 5 after the results dialog also closes this form; other values leave it
         ' open for another edit.
-        MILAVAN_Wyniki2D.ShowDialog()
+        MILAVAN_Wyniki2.ShowDialog()
         ' -------------------------------------------------------
         If Tryb_powrotu = 5 Then Close()
     End Sub

@@ -24,6 +24,35 @@ Partial Public Class MILAVAN_GeomP
     AddHandler Me.Load, AddressOf MILAVAN_GeomP_Load
   End Sub
 
+  Private Sub MILAVAN_GeomP_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    ' The sketch is drawn up to x 940 and y 80, and Paint copies it to 10,265.
+    ObszarRysowania = New Bitmap(940, 85)
+    Pisak1 = New Pen(Color.Black, 3)
+    Pisak2 = New Pen(Color.Blue, 2)
+    Pisak3 = New Pen(Color.Black, 6)
+    Cyfry = New Font("Arial", 9)
+    InicjujObszar()
+    For k As Integer = 1 To 8
+      IlePrzes(k) = Controls.Find("rbL" & k, True)(0)
+      EtykL(k) = Controls.Find("lblL" & k, True)(0)
+      WartL(k) = Controls.Find("txbL" & k, True)(0)
+    Next
+    Dim T() As String = Teksty_geom()
+    Text = T(0) : Label1.Text = T(1) : Label2.Text = T(2) : btnZmienL.Text = T(3) : btnZmienP.Text = T(4)
+    btnDalej.Image = imlPrzyciski.Images(Jezyk)
+    lblIdent.Text = Ident
+    lblGrub.Text = "t = " & IdentGr & " mm"
+    Czytaj_Geo()
+    For k As Integer = 1 To 8
+      WartL(k).Text = Format(L(k), "")
+    Next
+    Dim n As Integer = Ile_L
+    IlePrzes(n).Checked = True
+    Ile_L = n
+    Pierwsza_Geo()
+    Rysuj_belkeP()
+  End Sub
+
   Private Sub InicjujObszar()
 
     objGrafika = Graphics.FromImage(ObszarRysowania)
@@ -84,7 +113,7 @@ Partial Public Class MILAVAN_GeomP
     BelkaR(1, NP, NL, NR, MG_RR, MG_SW, MG_DS, MG_MP, MG_RE, MG_UG, MG_UGP, MG_MPP)
 
     MILAVAN_Wykres.ShowDialog()
-    MILAVAN1_WynikiP.ShowDialog()
+    MILAVAN_Wyniki2.ShowDialog()
     ' Return mode 5 closes this screen as well.
     If Tryb_powrotu = 5 Then Me.Close()
 

@@ -346,4 +346,39 @@ ble:
 
     End Sub
 
+''' <summary>
+    ''' Window title, span-count and span-length labels and the two end-support buttons of the
+    ''' geometry forms, in the language Jezyk.
+    ''' </summary>
+    Public Function Teksty_geom() As String()
+        Select Case Jezyk
+            Case 0
+                Return {"Geometria belki", "Liczba przęseł", "Rozpiętości [mm]:", "Zmień podporę lewą", "Zmień podporę prawą"}
+            Case 2
+                Return {"Геометрия балки", "Число пролетов", "Пролеты [мм]:", "Измени левую опору", "Измени правую опору"}
+            Case 3
+                Return {"Gerenda geometria", "Támaszközök száma", "Támaszközök [mm]:", "Bal támasz módosítása", "Jobb támasz módosítása"}
+            Case 4
+                Return {"Geometrie nosníku", "Počet polí", "Rozpětí [mm]:", "Změň levou podporu", "Změň pravou podporu"}
+            Case Else
+                Return {"Beam geometry", "Number of spans", "Spans [mm]:", "Change left support", "Change right support"}
+        End Select
+    End Function
+    ''' <summary>
+    ''' Restores the span count, the eight lengths and the nine support types from Geo.cfg, which
+    ''' Zapisz_GeoD and Zapisz_GeoP write; the other columns are skipped.
+    ''' </summary>
+    Public Sub Czytaj_Geo()
+        Dim Smiec As String = ""
+        FileOpen(1, Application.StartupPath & "\Configs\Geo.cfg", OpenMode.Input)
+        Input(1, Ile_L) : Input(1, Smiec)
+        For k As Integer = 1 To 8
+            Input(1, L(k)) : Input(1, Smiec) : Input(1, Smiec) : Input(1, Smiec)
+        Next
+        For k As Integer = 1 To 9
+            Input(1, TypPodp(k)) : Input(1, Smiec)
+        Next
+        FileClose(1)
+    End Sub
+
 End Module

@@ -311,7 +311,7 @@ Public Class MILAVAN_Wita
                         MILAVAN_Moddule.WspolCwla(5) = 1.0
                         Call MILAVAN_Dane.ShowDialog()
                     Case 1
-                        MILAVAN_Danebc.ShowDialog()
+                        MILAVAN2_DanebcD.ShowDialog()
                 End Select
             Case 1
                 Select Case MILAVAN_Moddule.Zadan
@@ -322,9 +322,9 @@ Public Class MILAVAN_Wita
                         MILAVAN_Moddule.WspolCwla(3) = 1.1
                         MILAVAN_Moddule.WspolCwla(4) = 1.13
                         MILAVAN_Moddule.WspolCwla(5) = 1.0
-                        MILAVAN_DaneP.ShowDialog()
+                        MILAVAN_Dane.ShowDialog()
                     Case 1
-                        MILAVAN_DanebcP.ShowDialog()
+                        MILAVAN2_DanebcD.ShowDialog()
                 End Select
             Case 2        'podwójne
                 ' Keeps Zadan consistent with the only dialog available for double sheets.

@@ -1,0 +1,3 @@
+Public Class MILAVAN_Dane
+
+End Class

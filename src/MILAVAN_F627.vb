@@ -1,0 +1,3 @@
+Public Class MILAVAN_F627
+
+End Class

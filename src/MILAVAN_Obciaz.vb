@@ -1,0 +1,3 @@
+Public Class MILAVAN_Obciaz
+
+End Class

@@ -1,0 +1,3 @@
+Public Class MILAVAN_Pytanie3
+
+End Class

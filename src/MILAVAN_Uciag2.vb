@@ -1,0 +1,3 @@
+Public Class MILAVAN_Uciag2
+
+End Class

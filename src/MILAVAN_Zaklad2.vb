@@ -1,0 +1,3 @@
+Public Class MILAVAN_Zaklad2
+
+End Class

@@ -1,0 +1,3 @@
+Public Class MILAVAN_logo
+
+End Class
