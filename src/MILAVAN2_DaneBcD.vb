@@ -83,6 +83,7 @@ Public Class MILAVAN2_DanebcD
             StalW(i) = 0
         Next
         b = CzytajSng(txbB.Text)
+        If Not WyjscieSng Then txbB.Focus() : Exit Sub
         ' With no gamma button checked, 1.35 is stored.
         If rbt110.Checked Then GammaCwla = 1.1 Else If rbt115.Checked Then GammaCwla = 1.15 Else GammaCwla = 1.35
         If chkCiezWl.Checked Then Uw_cwl = 1 Else Uw_cwl = 0

@@ -73,8 +73,8 @@ Public Class MILAVAN_GeomD
         Zapisz_B7cfg()
         ' Saved after Rysuj_belkeD, so the pictures show the current beam; both files are
         ' overwritten each time.
-        ObszarRysowania.Save(Application.StartupPath & "\Belka.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
-        ObszarRysowania.Save(Application.StartupPath & "\Belka.png", System.Drawing.Imaging.ImageFormat.Png)
+        ObszarRysowania.Save(Application.StartupPath & "/Belka.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+        ObszarRysowania.Save(Application.StartupPath & "/Belka.png", System.Drawing.Imaging.ImageFormat.Png)
         Zapisz_GeoD()
         ' Re-armed before load entry; if it is False afterwards, the calculation is skipped.
         Kontynuacja = True

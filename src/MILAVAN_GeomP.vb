@@ -80,8 +80,8 @@ Partial Public Class MILAVAN_GeomP
     Next
 
     Zapisz_B7cfg()
-    ObszarRysowania.Save(Application.StartupPath & "\Belka.bmp", ImageFormat.Bmp)
-    ObszarRysowania.Save(Application.StartupPath & "\Belka.png", ImageFormat.Png)  '# 1.41
+    ObszarRysowania.Save(Application.StartupPath & "/Belka.bmp", ImageFormat.Bmp)
+    ObszarRysowania.Save(Application.StartupPath & "/Belka.png", ImageFormat.Png)  '# 1.41
     Zapisz_GeoP()
     ' This is set to True before the load dialog so that the dialog can clear it to stop the
     ' analysis.

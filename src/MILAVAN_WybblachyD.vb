@@ -42,6 +42,7 @@ Public Class MILAVAN_WybblachyD
             NazwaPliku = "BP" & Format(Idol + Wybr_bla_nr - 1, "00") & "n.dan"
         End If
         Nr_plikuS = (Format(Idol + Wybr_bla_nr - 1, "00"))
+        Nr_plikuV = Nr_plikuS
 
         ' The p or n file holds Ile_t values, one for each thickness and in the same order as tt.
         FileOpen(1, Katalog & NazwaPliku, OpenMode.Input)

@@ -37,7 +37,7 @@ Public Class MILAVAN_Wyniki2
         PrintLine(1, Application.StartupPath & "\BP1.wyd")
         FileClose(1)
         Nr_t = Shell("""" & Application.StartupPath & _
-               "\W98_prt.exe""  """ & Application.StartupPath & "W_KK.txt""", vbHide, True, 10000)
+               "\W98_prt.exe""  """ & Application.StartupPath & "\W_KK.txt""", vbHide, True, 10000)
         fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
         Picture2.Image = Image.FromStream(fs)
         fs.Close()
@@ -48,7 +48,7 @@ Public Class MILAVAN_Wyniki2
         PrintLine(1, Application.StartupPath & "\BP1.wyd")
         FileClose(1)
         Nr_t = Shell("""" & Application.StartupPath & _
-             "\W98_prt.exe""  """ & Application.StartupPath & "W_KK.txt""", vbHide, True, 10000)
+             "\W98_prt.exe""  """ & Application.StartupPath & "\W_KK.txt""", vbHide, True, 10000)
     End Sub
 
     Private Sub ToolStrip1_ItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ToolStrip1.ItemClicked
@@ -185,7 +185,7 @@ Public Class MILAVAN_Wyniki2
         PrintLine(1, Application.StartupPath & "\BP1.wyd")
         FileClose(1)
         Nr_t = Shell("""" & Application.StartupPath & _
-               "\W98_prt.exe""  """ & Application.StartupPath & "W_KK.txt""", vbHide, True, 10000)
+               "\W98_prt.exe""  """ & Application.StartupPath & "\W_KK.txt""", vbHide, True, 10000)
         fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
         Picture2.Image = Image.FromStream(fs)
         fs.Close()
@@ -196,7 +196,7 @@ Public Class MILAVAN_Wyniki2
         PrintLine(1, Application.StartupPath & "\BP1.wyd")
         FileClose(1)
         Nr_t = Shell("""" & Application.StartupPath & _
-             "\W98_prt.exe""  """ & Application.StartupPath & "W_KK.txt""", vbHide, True, 10000)
+             "\W98_prt.exe""  """ & Application.StartupPath & "\W_KK.txt""", vbHide, True, 10000)
 
 
     End Sub
@@ -218,7 +218,7 @@ Public Class MILAVAN_Wyniki2
         DrukKK = 2
         Call Zapis_W2_dlaW98()
         Nr_t = Shell("""" & Application.StartupPath & _
-            "\W98_prt.exe""  """ & Application.StartupPath & "W_KK.txt""", vbHide, True, 10000)
+            "\W98_prt.exe""  """ & Application.StartupPath & "\W_KK.txt""", vbHide, True, 10000)
     End Sub
 
     Private Sub tbPrintW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbPrintW.Click
@@ -232,7 +232,7 @@ Public Class MILAVAN_Wyniki2
         DrukKK = 2
         Call Zapis_W2_dlaW98()
         Nr_t = Shell("""" & Application.StartupPath & _
-         "\W98_prt.exe""  """ & Application.StartupPath & "W_KK.txt""", vbHide, True, 10000)
+         "\W98_prt.exe""  """ & Application.StartupPath & "\W_KK.txt""", vbHide, True, 10000)
     End Sub
 
 
@@ -1896,7 +1896,7 @@ Public Class MILAVAN_Wyniki2
         PrintLine(1, Application.StartupPath & "\BP1.wyd")
         FileClose(1)
         L1 = Shell("""" & Application.StartupPath & _
-                "\W98_prt.exe""  """ & Application.StartupPath & "W_KK.txt""", vbHide, True, 10000)
+                "\W98_prt.exe""  """ & Application.StartupPath & "\W_KK.txt""", vbHide, True, 10000)
 
 
     End Sub
