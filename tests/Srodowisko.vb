@@ -21,6 +21,36 @@ Public MustInherit Class Srodowisko
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>
+    ''' Runs Akcja as a user's click would, while a timer deals with each window that opens on the
+    ''' way (dialogs and message boxes): Odpowiedz gets it and may fill it and click on; a window it
+    ''' leaves open is closed. Returns the title and, for a message box, the message of each window.
+    ''' </summary>
+    Protected Shared Function Okna(ByVal Akcja As Action, Optional ByVal Odpowiedz As Action(Of Form) = Nothing) As List(Of String)
+        Dim Widziane As New List(Of Form), Opisy As New List(Of String)
+        For Each f As Form In Application.OpenForms : Widziane.Add(f) : Next
+        Dim Zegar As New Timer With {.Interval = 150}
+        AddHandler Zegar.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms
+                    If Widziane.Contains(f) OrElse Not f.Visible Then Continue For
+                    Widziane.Add(f)
+                    Dim Pole = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                    Opisy.Add(f.Text & If(Pole Is Nothing, "", ": " & CStr(Pole.GetValue(f))))
+                    If Odpowiedz IsNot Nothing And Pole Is Nothing Then Odpowiedz(f)
+                    If f.Visible Then f.Close()
+                    Exit For
+                Next
+            End Sub
+        Zegar.Start()
+        Try
+            Akcja()
+        Finally
+            Zegar.Stop()
+        End Try
+        Return Opisy
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         FileClose()
         For Each Para In Zapisane
