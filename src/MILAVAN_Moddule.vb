@@ -369,11 +369,11 @@ ble:
     ''' Zapisz_GeoD and Zapisz_GeoP write; the other columns are skipped.
     ''' </summary>
     Public Sub Czytaj_Geo()
-        Dim Smiec As String = ""
+        Dim Smiec As String = "", Liczba As Single
         FileOpen(1, Application.StartupPath & "\Configs\Geo.cfg", OpenMode.Input)
         Input(1, Ile_L) : Input(1, Smiec)
         For k As Integer = 1 To 8
-            Input(1, L(k)) : Input(1, Smiec) : Input(1, Smiec) : Input(1, Smiec)
+            Input(1, L(k)) : Input(1, Liczba) : Input(1, Liczba) : Input(1, Smiec)
         Next
         For k As Integer = 1 To 9
             Input(1, TypPodp(k)) : Input(1, Smiec)

@@ -37,8 +37,12 @@ Public MustInherit Class Srodowisko
                     Widziane.Add(f)
                     Dim Pole = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                     Opisy.Add(f.Text & If(Pole Is Nothing, "", ": " & CStr(Pole.GetValue(f))))
-                    If Odpowiedz IsNot Nothing And Pole Is Nothing Then Odpowiedz(f)
-                    If f.Visible Then f.Close()
+                    ' Answered after this tick, as a timer does not tick again while its handler runs.
+                    Dim Okno As Form = f, Komunikat As Boolean = Pole IsNot Nothing
+                    Okno.BeginInvoke(Sub()
+                                         If Odpowiedz IsNot Nothing And Not Komunikat Then Odpowiedz(Okno)
+                                         If Okno.Visible Then Okno.Close()
+                                     End Sub)
                     Exit For
                 Next
             End Sub
