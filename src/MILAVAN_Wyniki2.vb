@@ -13,13 +13,13 @@ Public Class MILAVAN_Wyniki2
     Dim fs As FileStream
     Dim drukb, VVR As Boolean
     Dim Numer, Sciezka As String
-    Dim MaksWyk, R_Rd, R2_Rd, RB_Rd, Mp_Rd, M_Rd, V_Rd, _
+    Friend MaksWyk, R_Rd, R2_Rd, RB_Rd, Mp_Rd, M_Rd, V_Rd, _
             R1, R2, R3, M1, M2, V1, _
             R_Rdw, R2_Rdw, RB_Rdw, Mp_Rdw, M_Rdw, V_Rdw As Single
     ''' <summary>
     ''' Used from index 1. Filled by WartosciRd and read as the V_Rd of the shear checks.
     ''' </summary>
-    Dim VRd(13) As Single
+    Friend VRd(13) As Single
     Dim Podp_wsp, NRK As Integer
     Dim NumerKK As Integer
 
@@ -742,7 +742,7 @@ Public Class MILAVAN_Wyniki2
     ''' Fills the *_Rd fields and VRd for the selected thickness Wybr_t_nr. Nothing in this class
     ''' changes them afterwards, so a single call before the checks serves the whole report.
     ''' </summary>
-    Private Sub WartosciRd()
+    Friend Sub WartosciRd()
 
         Dim K1, K2 As String
         Dim PC As Integer
