@@ -92,7 +92,7 @@ Public Class MILAVAN2_DanebcD
         If rbtS320.Checked Then StalW(3) = 1 : fyb = 320
         If rbtS350.Checked Then StalW(4) = 1 : fyb = 350
         Zapisz_B7cfg()
-        MILAVAN_WybblachyD.ShowDialog()
+        If Perfo = 2 Then MILAVAN_WybblachyD.ShowDialog() Else MILAVAN_Wybblachy.ShowDialog()
         ' Return mode 5 from the next dialog also closes this one.
         If Tryb_powrotu = 5 Then Me.Close()
         If Kontynuacja Then

@@ -25,13 +25,7 @@ Partial Public Class MILAVAN_GeomP
   End Sub
 
   Private Sub MILAVAN_GeomP_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-    ' The sketch is drawn up to x 940 and y 80, and Paint copies it to 10,265.
-    ObszarRysowania = New Bitmap(940, 85)
-    Pisak1 = New Pen(Color.Black, 3)
-    Pisak2 = New Pen(Color.Blue, 2)
-    Pisak3 = New Pen(Color.Black, 6)
-    Cyfry = New Font("Arial", 9)
-    InicjujObszar()
+    Przybory()
     For k As Integer = 1 To 8
       IlePrzes(k) = Controls.Find("rbL" & k, True)(0)
       EtykL(k) = Controls.Find("lblL" & k, True)(0)
@@ -51,6 +45,26 @@ Partial Public Class MILAVAN_GeomP
     Ile_L = n
     Pierwsza_Geo()
     Rysuj_belkeP()
+  End Sub
+
+  ''' <summary>
+  ''' The bitmap, pens and font of the sketch, which is drawn up to x 940 and y 80; Paint copies
+  ''' it to 10,265.
+  ''' </summary>
+  Private Sub Przybory()
+    ObszarRysowania = New Bitmap(940, 85)
+    Pisak1 = New Pen(Color.Black, 3)
+    Pisak2 = New Pen(Color.Blue, 2)
+    Pisak3 = New Pen(Color.Black, 6)
+    Cyfry = New Font("Arial", 9)
+    InicjujObszar()
+  End Sub
+
+  ''' <summary>Belka.bmp of the beam the typical task built, without showing this form.</summary>
+  Friend Sub Zapisz_szkic()
+    Przybory()
+    Rysuj_belkeP()
+    ObszarRysowania.Save(Application.StartupPath & "/Belka.bmp", ImageFormat.Bmp)
   End Sub
 
   Private Sub InicjujObszar()
