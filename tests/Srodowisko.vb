@@ -16,6 +16,16 @@ Public MustInherit Class Srodowisko
         MILAVAN.My.MyProject.Forms.MILAVAN_Wita.Czytaj_cfg()
     End Sub
 
+    ''' <summary>The sheet T135 S320 of the catalogue (BP36), 1.00 mm, in positive position, b = 100 mm.</summary>
+    Protected Shared Sub Blacha36()
+        Ident = "T135 S320" : IdentGr = "1.00" : Nr_plikuS = "36" : Nr_plikuV = "36" : Perfo = 0
+        Wybr_t_nr = 3 : Ile_t = 6 : Pozytyw = True : b = 100
+        Dim Grubosci() As Single = {0.75, 0.88, 1.0, 1.13, 1.25, 1.5}
+        For k As Integer = 1 To 6
+            tt(k) = Grubosci(k - 1) : Jk(k) = 0.015 * tt(k) * 135 ^ 2
+        Next
+    End Sub
+
     ''' <summary>Clicks a control that has no PerformClick, as a user would.</summary>
     Protected Shared Sub Kliknij(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
