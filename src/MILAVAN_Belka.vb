@@ -37,6 +37,16 @@ Module MILAVAN_Belka
         Next
     End Sub
 
+    ''' <summary>The node of support i (1 to Ile_L + 1): the i-th node whose TypW is above 0.</summary>
+    Public Function Wezel_podp(ByVal i As Integer) As Integer
+        Dim n As Integer = 0
+        Do While i > 0
+            n += 1
+            If TypW(n) > 0 Then i -= 1
+        Loop
+        Return n
+    End Function
+
     Private Sub Wezel(ByVal x As Single, ByVal Typ As Integer)
         NP += 1
         Wspol_W(NP - 1) = x

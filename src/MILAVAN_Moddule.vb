@@ -365,6 +365,24 @@ ble:
         End Select
     End Function
     ''' <summary>
+    ''' Labels of the joint dialogs in the language Jezyk: support, fastener, its design resistance,
+    ''' sketch, two-sided, one-sided, Next, Back, and the message for a missing resistance.
+    ''' </summary>
+    Public Function Teksty_styku() As String()
+        Select Case Jezyk
+            Case 0
+                Return {"Podpora", "Łącznik", "Nośność obliczeniowa łącznika na ścinanie [kN]", "Szkic", "dwustronny", "jednostronny", "Dalej", "Wróć", "Podaj nośność łącznika!"}
+            Case 2
+                Return {"Опора", "Крепёж", "Расчётная несущая способность крепежа на срез [кН]", "Эскиз", "двусторонний", "односторонний", "Далее", "Назад", "Введи несущую способность крепежа!"}
+            Case 3
+                Return {"Támasz", "Kötőelem", "Egy kötőelem nyírási tervezési ellenállása [kN]", "Vázlat", "kétoldali", "egyoldali", "Tovább", "Vissza", "Add meg a kötőelem ellenállását!"}
+            Case 4
+                Return {"Podpora", "Spojovací prvek", "Návrhová únosnost jednoho spoje ve střihu [kN]", "Náčrt", "oboustranný", "jednostranný", "Dále", "Zpět", "Zadej únosnost spoje!"}
+            Case Else
+                Return {"Support", "Fastener", "Design shear resistance of one fastener [kN]", "Sketch", "two-sided", "one-sided", "Next", "Back", "Type the resistance of the fastener!"}
+        End Select
+    End Function
+    ''' <summary>
     ''' Restores the span count, the eight lengths and the nine support types from Geo.cfg, which
     ''' Zapisz_GeoD and Zapisz_GeoP write; the other columns are skipped.
     ''' </summary>

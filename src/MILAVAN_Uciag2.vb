@@ -3,33 +3,10 @@ Public Class MILAVAN_Uciag2
     Dim Brak As String
 
     Private Sub MILAVAN_Uciag2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Select Case Jezyk
-            Case 0
-                Me.Text = "Uciąglenie" : lblPodpora.Text = "Podpora" : lblNazwa.Text = "Łącznik"
-                lblNosnosc.Text = "Nośność obliczeniowa łącznika na ścinanie [kN]" : grbSzkic.Text = "Szkic"
-                rbtDwustronny.Text = "dwustronny" : rbtJednostronny.Text = "jednostronny"
-                btnDalej.Text = "Dalej" : btnWroc.Text = "Wróć" : Brak = "Podaj nośność łącznika!"
-            Case 1
-                Me.Text = "Continuity joint" : lblPodpora.Text = "Support" : lblNazwa.Text = "Fastener"
-                lblNosnosc.Text = "Design shear resistance of one fastener [kN]" : grbSzkic.Text = "Sketch"
-                rbtDwustronny.Text = "two-sided" : rbtJednostronny.Text = "one-sided"
-                btnDalej.Text = "Next" : btnWroc.Text = "Back" : Brak = "Type the resistance of the fastener!"
-            Case 2
-                Me.Text = "Жесткое сопряжение" : lblPodpora.Text = "Опора" : lblNazwa.Text = "Крепёж"
-                lblNosnosc.Text = "Расчётная несущая способность крепежа на срез [кН]" : grbSzkic.Text = "Эскиз"
-                rbtDwustronny.Text = "двусторонний" : rbtJednostronny.Text = "односторонний"
-                btnDalej.Text = "Далее" : btnWroc.Text = "Назад" : Brak = "Введи несущую способность крепежа!"
-            Case 3
-                Me.Text = "Folyamatos csatlakozás" : lblPodpora.Text = "Támasz" : lblNazwa.Text = "Kötőelem"
-                lblNosnosc.Text = "Egy kötőelem nyírási tervezési ellenállása [kN]" : grbSzkic.Text = "Vázlat"
-                rbtDwustronny.Text = "kétoldali" : rbtJednostronny.Text = "egyoldali"
-                btnDalej.Text = "Tovább" : btnWroc.Text = "Vissza" : Brak = "Add meg a kötőelem ellenállását!"
-            Case 4
-                Me.Text = "Pevné spojení" : lblPodpora.Text = "Podpora" : lblNazwa.Text = "Spojovací prvek"
-                lblNosnosc.Text = "Návrhová únosnost jednoho spoje ve střihu [kN]" : grbSzkic.Text = "Náčrt"
-                rbtDwustronny.Text = "oboustranný" : rbtJednostronny.Text = "jednostranný"
-                btnDalej.Text = "Dále" : btnWroc.Text = "Zpět" : Brak = "Zadej únosnost spoje!"
-        End Select
+        Dim T() As String = Teksty_styku()
+        Me.Text = {"Uciąglenie", "Continuity joint", "Жесткое сопряжение", "Folyamatos csatlakozás", "Pevné spojení"}(Jezyk)
+        lblPodpora.Text = T(0) : lblNazwa.Text = T(1) : lblNosnosc.Text = T(2) : grbSzkic.Text = T(3)
+        rbtDwustronny.Text = T(4) : rbtJednostronny.Text = T(5) : btnDalej.Text = T(6) : btnWroc.Text = T(7) : Brak = T(8)
         cmbPodpora.Items.Clear()
         For k As Integer = 1 To Ile_St
             cmbPodpora.Items.Add(ListaPSt(k))
@@ -40,7 +17,7 @@ Public Class MILAVAN_Uciag2
     Private Sub btnDalej_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDalej.Click
         Nos_lacz = CzytajSng(txbNosnosc.Text)
         If Not WyjscieSng Then MessageBox.Show(Brak, UwagaS, MessageBoxButtons.OK, MessageBoxIcon.Error) : txbNosnosc.Focus() : Exit Sub
-        Dim i As Integer = ListaPSt(cmbPodpora.SelectedIndex + 1), n As Integer = MILAVAN_Zaklad2.Wezel_podp(i)
+        Dim i As Integer = ListaPSt(cmbPodpora.SelectedIndex + 1), n As Integer = Wezel_podp(i)
         Dim po, fi, hbl As Single
         Nr_podp_Uc = i : NazwaWkr = txbNazwa.Text
         PrzypadUciag = If(rbtDwustronny.Checked, 1, 2) + If(Perfo = 2, 2, 0)

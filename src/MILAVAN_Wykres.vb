@@ -21,7 +21,7 @@ Public Class MILAVAN_Wykres
         Dim G As Graphics = Graphics.FromImage(Wykres)
         G.Clear(Color.White)
         Linia(G, MG_MPP, 110, T(1), Dl, Pismo)
-        Linia(G, MG_UGP, 320, T(2), Dl, Pismo)
+        Linia(G, MG_UGP, 310, T(2), Dl, Pismo)
         G.Dispose()
         G = Graphics.FromImage(Wezly)
         G.Clear(Color.White)
@@ -54,7 +54,7 @@ Public Class MILAVAN_Wykres
                 If Math.Abs(V(e, k, 2)) > Math.Abs(V(e, kmax, 2)) Then kmax = k
             Next
             G.DrawLines(Pens.Red, Punkty)
-            G.DrawString(Format(V(e, kmax, 2), "0.00"), Pismo, Brushes.Blue, Punkty(kmax).X - 12, Punkty(kmax).Y + If(V(e, kmax, 2) > 0, 2, -14))
+            G.DrawString(Format(V(e, kmax, 2), "0.00"), Pismo, Brushes.Blue, Math.Min(Punkty(kmax).X - 12, 900), Punkty(kmax).Y + If(V(e, kmax, 2) > 0, 2, -14))
         Next
     End Sub
 

@@ -3,49 +3,16 @@ Public Class MILAVAN_Zaklad2
     Dim Brak As String
 
     Private Sub MILAVAN_Zaklad2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Select Case Jezyk
-            Case 0
-                Me.Text = "Połączenie zakładkowe" : lblPodpora.Text = "Podpora" : lblNazwa.Text = "Łącznik"
-                lblNosnosc.Text = "Nośność obliczeniowa łącznika na ścinanie [kN]" : grbSzkic.Text = "Szkic"
-                rbtDwustronny.Text = "dwustronny" : rbtJednostronny.Text = "jednostronny"
-                btnDalej.Text = "Dalej" : btnWroc.Text = "Wróć" : Brak = "Podaj nośność łącznika!"
-            Case 1
-                Me.Text = "Lap joint" : lblPodpora.Text = "Support" : lblNazwa.Text = "Fastener"
-                lblNosnosc.Text = "Design shear resistance of one fastener [kN]" : grbSzkic.Text = "Sketch"
-                rbtDwustronny.Text = "two-sided" : rbtJednostronny.Text = "one-sided"
-                btnDalej.Text = "Next" : btnWroc.Text = "Back" : Brak = "Type the resistance of the fastener!"
-            Case 2
-                Me.Text = "Нахлёстка" : lblPodpora.Text = "Опора" : lblNazwa.Text = "Крепёж"
-                lblNosnosc.Text = "Расчётная несущая способность крепежа на срез [кН]" : grbSzkic.Text = "Эскиз"
-                rbtDwustronny.Text = "двусторонний" : rbtJednostronny.Text = "односторонний"
-                btnDalej.Text = "Далее" : btnWroc.Text = "Назад" : Brak = "Введи несущую способность крепежа!"
-            Case 3
-                Me.Text = "Toldás" : lblPodpora.Text = "Támasz" : lblNazwa.Text = "Kötőelem"
-                lblNosnosc.Text = "Egy kötőelem nyírási tervezési ellenállása [kN]" : grbSzkic.Text = "Vázlat"
-                rbtDwustronny.Text = "kétoldali" : rbtJednostronny.Text = "egyoldali"
-                btnDalej.Text = "Tovább" : btnWroc.Text = "Vissza" : Brak = "Add meg a kötőelem ellenállását!"
-            Case 4
-                Me.Text = "Překrytí" : lblPodpora.Text = "Podpora" : lblNazwa.Text = "Spojovací prvek"
-                lblNosnosc.Text = "Návrhová únosnost jednoho spoje ve střihu [kN]" : grbSzkic.Text = "Náčrt"
-                rbtDwustronny.Text = "oboustranný" : rbtJednostronny.Text = "jednostranný"
-                btnDalej.Text = "Dále" : btnWroc.Text = "Zpět" : Brak = "Zadej únosnost spoje!"
-        End Select
+        Dim T() As String = Teksty_styku()
+        Me.Text = {"Połączenie zakładkowe", "Lap joint", "Нахлёстка", "Toldás", "Překrytí"}(Jezyk)
+        lblPodpora.Text = T(0) : lblNazwa.Text = T(1) : lblNosnosc.Text = T(2) : grbSzkic.Text = T(3)
+        rbtDwustronny.Text = T(4) : rbtJednostronny.Text = T(5) : btnDalej.Text = T(6) : btnWroc.Text = T(7) : Brak = T(8)
         cmbPodpora.Items.Clear()
         For k As Integer = 1 To Ile_Z
             cmbPodpora.Items.Add(ListaPZ(k))
         Next
         cmbPodpora.SelectedIndex = 0
     End Sub
-
-    ''' <summary>The node of support i (1 to Ile_L + 1): the i-th node whose TypW is above 0.</summary>
-    Friend Shared Function Wezel_podp(ByVal i As Integer) As Integer
-        Dim n As Integer = 0
-        Do While i > 0
-            n += 1
-            If TypW(n) > 0 Then i -= 1
-        Loop
-        Return n
-    End Function
 
     Private Sub btnDalej_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDalej.Click
         Nos_lacz = CzytajSng(txbNosnosc.Text)
