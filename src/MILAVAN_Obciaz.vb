@@ -26,8 +26,8 @@ Public Class MILAVAN_Obciaz
         For c As Integer = 0 To 4
             dgvObc.Columns(c).HeaderText = Naglowki(c)
         Next
-        For r As Integer = 1 To Ile_qc
-            dgvObc.Rows(r - 1).SetValues(q1c(r), q2c(r), x1q(r), x2q(r), Wspqc(r))
+        For r As Integer = 1 To 8
+            If r <= Ile_qc Then dgvObc.Rows(r - 1).SetValues(q1c(r), q2c(r), x1q(r), x2q(r), Wspqc(r)) Else dgvObc.Rows(r - 1).SetValues("", "", "", "", "")
         Next
         ' Only a support still marked as a lap joint keeps its overlap.
         For p As Integer = 2 To 8
