@@ -81,10 +81,10 @@ Module MILAVAN_Belka
 
     ''' <summary>
     ''' Load at x [m] in kN/m, downward positive: the Ile_qc loads q1c..q2c spread linearly from
-    ''' x1q to x2q [mm], and the self weight over the whole beam when Uw_cwl. Tryb 1 gives design
-    ''' values (Wspqc, GammaCwla), Tryb 0 characteristic ones.
+    ''' x1q to x2q [mm], and g, the self weight over the whole beam. Tryb 1 gives design values
+    ''' (Wspqc), Tryb 0 characteristic ones.
     ''' </summary>
-    Private Function Obciazenie(ByVal x As Double, ByVal Tryb As Integer) As Double
+    Private Function Obciazenie(ByVal x As Double, ByVal Tryb As Integer, ByVal g As Double) As Double
         Dim q As Double = 0, a, c As Double
         For j As Integer = 1 To Ile_qc
             a = x1q(j) / 1000 : c = x2q(j) / 1000
@@ -92,8 +92,7 @@ Module MILAVAN_Belka
                 q += (q1c(j) + (q2c(j) - q1c(j)) * (x - a) / (c - a)) * If(Tryb = 1, Wspqc(j), 1)
             End If
         Next
-        If Uw_cwl = 1 Then q += Ciezar_wl() * If(Tryb = 1, GammaCwla, 1)
-        Return q
+        Return q + g
     End Function
 
     ''' <summary>
@@ -112,13 +111,15 @@ Module MILAVAN_Belka
         Dim K(n - 1, 3), F(n - 1), u(n - 1) As Double
         Dim Sily(NL * Ile_odc, 3) As Double                    ' end forces of each sub-element
         Dim Fe(NL * Ile_odc, 3) As Double
+        ' The self weight, design (GammaCwla) or characteristic, when Uw_cwl adds it.
+        Dim Cw As Double = If(Uw_cwl = 1, Ciezar_wl() * If(Tryb = 1, GammaCwla, 1), 0)
         For e As Integer = 1 To NL
             Dim lo As Double = (Wspol_W(e) - Wspol_W(e - 1)) / Ile_odc
             Dim EI As Double = E_stali * Jstat(e) * 0.00000001
             For m As Integer = 1 To Ile_odc
                 Dim s As Integer = (e - 1) * Ile_odc + m
                 Dim a As Double = Wspol_W(e - 1) + (m - 1) * lo
-                Obciazenie_odc(a, lo, Tryb, Fe, s)
+                Obciazenie_odc(a, lo, Tryb, Cw, Fe, s)
                 Dim ke() As Double = Sztywnosc(EI, lo)
                 Dim d As Integer = 2 * (s - 1)
                 For r As Integer = 0 To 3
@@ -238,7 +239,7 @@ Module MILAVAN_Belka
     ''' Nodal loads of the sub-element s from a to a + lo that do the same work as the load on it
     ''' (upward positive), integrated exactly by 3-point Gauss between the ends of the loads.
     ''' </summary>
-    Private Sub Obciazenie_odc(ByVal a As Double, ByVal lo As Double, ByVal Tryb As Integer, ByVal Fe(,) As Double, ByVal s As Integer)
+    Private Sub Obciazenie_odc(ByVal a As Double, ByVal lo As Double, ByVal Tryb As Integer, ByVal g As Double, ByVal Fe(,) As Double, ByVal s As Integer)
         Dim Granice As New List(Of Double) From {a, a + lo}
         For j As Integer = 1 To Ile_qc
             For Each x As Double In {x1q(j) / 1000, x2q(j) / 1000}
@@ -250,9 +251,9 @@ Module MILAVAN_Belka
         For p As Integer = 0 To Granice.Count - 2
             Dim h As Double = Granice(p + 1) - Granice(p)
             If h <= 0 Then Continue For
-            For g As Integer = 0 To 2
-                Dim x As Double = Granice(p) + h * (1 + Pg(g)) / 2
-                Dim q As Double = -Obciazenie(x, Tryb) * Wg(g) * h / 2
+            For r As Integer = 0 To 2
+                Dim x As Double = Granice(p) + h * (1 + Pg(r)) / 2
+                Dim q As Double = -Obciazenie(x, Tryb, g) * Wg(r) * h / 2
                 Dim z As Double = (x - a) / lo
                 Fe(s, 0) += q * (1 - 3 * z * z + 2 * z ^ 3)
                 Fe(s, 1) += q * lo * (z - 2 * z * z + z ^ 3)
