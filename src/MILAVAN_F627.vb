@@ -45,10 +45,13 @@ Public Class MILAVAN_F627
     End Sub
 
     ' (6.27) at node n: |M_Ed| / M_R + (2 |V_Ed| / V_R - 1)^2 where |V_Ed| > 0.5 V_R, else |M_Ed| / M_R;
-    ' M_R = Mp_Rd for a hogging (negative) M_Ed, else M_Rd; V_R = VRd(Wybr_t_nr).
+    ' M_R and V_R are those the report's checks used at node n; where it used none, M_R = Mp_Rd
+    ' for a hogging (negative) M_Ed, else M_Rd, and V_R = VRd(Wybr_t_nr).
     Friend Function Interakcja(ByVal n As Integer) As Single
         With MILAVAN_Wyniki2
             Dim MR As Single = If(MG_SW(n, 5) < 0, .Mp_Rd, .M_Rd), VR As Single = .VRd(Wybr_t_nr)
+            If .M1_W(n) > 0 Then MR = If(MG_SW(n, 5) < 0, .M1_W(n), .M2_W(n))
+            If .V1_W(n) > 0 Then VR = .V1_W(n)
             Interakcja = Math.Abs(MG_SW(n, 5)) / MR
             If Math.Abs(MG_SW(n, 3)) > 0.5 * VR Then Interakcja += (2 * Math.Abs(MG_SW(n, 3)) / VR - 1) ^ 2
         End With

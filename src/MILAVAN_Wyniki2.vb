@@ -20,6 +20,10 @@ Public Class MILAVAN_Wyniki2
     ''' Used from index 1. Filled by WartosciRd and read as the V_Rd of the shear checks.
     ''' </summary>
     Friend VRd(13) As Single
+    ''' <summary>
+    ''' Per node, the M1, M2 and V1 that the checks of Wyniki_Wy used there; 0 where none was.
+    ''' </summary>
+    Friend M1_W(), M2_W(), V1_W() As Single
     Dim Podp_wsp, NRK As Integer
     Dim NumerKK As Integer
 
@@ -872,6 +876,7 @@ Public Class MILAVAN_Wyniki2
                 Akty = Akty + 4.5
             Case 2
                 'Kryterium 2 Moment - kombinacje graniczne
+                M1_W(If(Num = 1, 1, NP)) = M1 : M2_W(If(Num = 1, 1, NP)) = M2
 
                 kan.WriteLine("3,5.," & NaszFor(Akty, "##0.0") & ",1,1.6,3.4,1.,0.,0,0,0,400,5")
                 kan.WriteLine(Numer & "(6.7)          |M")
@@ -931,6 +936,7 @@ Public Class MILAVAN_Wyniki2
             Case 4
 
                 'kryterium 3 sciananie - kombinacje graniczne
+                V1_W(Num) = V1
                 kan.WriteLine("3,5.," & NaszFor(Akty, "##0.0") & ",1,1.6,3.4,1.,0.,0,0,0,400,5")
                 kan.WriteLine(Numer & "(6.8)          |V")
                 IndexL("Ed")
@@ -993,6 +999,7 @@ Public Class MILAVAN_Wyniki2
 
             Case 20
                 'Kryterium 2 moment z pominiecie sily poprzecznej - kombinacje graniczne
+                M1_W(Num) = M1 : M2_W(Num) = M2
 
                 kan.WriteLine("3,5.," & NaszFor(Akty, "##0.0") & ",1,1.6,3.4,1.,0.,0,0,0,400,5")
                 kan.WriteLine(Numer & "(6.7)          |M")
@@ -1261,6 +1268,7 @@ Public Class MILAVAN_Wyniki2
         ' Must run before any check below, since all R_Rd, Mp_Rd, M_Rd and VRd values come from
         ' it.
         Call WartosciRd()
+        ReDim M1_W(NP), M2_W(NP), V1_W(NP)
         '_____________________________________________________________________________________
         If TypPodp(1) = 3 Then
             Numer = "2" & " : " : NumerKK = 2
