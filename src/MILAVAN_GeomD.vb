@@ -319,7 +319,7 @@ Public Class MILAVAN_GeomD
     ' ----------------------------------------------------------------
     Private Sub btnZmienP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZmienP.Click
         ' The right end is entry Ile_L + 1, so after the span count changes this cycles a
-        ' different entry, and the old end type stays with an inner node.
+        ' different entry; the load dialog sets the old end type on an inner node back to 1.
         TypPodp(Ile_L + 1) += 1
         If TypPodp(Ile_L + 1) > 3 Then TypPodp(Ile_L + 1) = 1
         Rysuj_belkeD()

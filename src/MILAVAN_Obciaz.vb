@@ -29,10 +29,13 @@ Public Class MILAVAN_Obciaz
         For r As Integer = 1 To 8
             If r <= Ile_qc Then dgvObc.Rows(r - 1).SetValues(q1c(r), q2c(r), x1q(r), x2q(r), Wspqc(r)) Else dgvObc.Rows(r - 1).SetValues("", "", "", "", "")
         Next
-        ' Only a support still marked as a lap joint keeps its overlap.
+        ' Only a support still marked as a lap joint keeps its overlap. The geometry's Next has
+        ' dropped every reinforcement, so the other inner supports and the span marks start plain.
         For p As Integer = 2 To 8
             If TypPodp(p) <> 5 Then DoW2Z(p) = 0
+            If TypPodp(p) <> 5 And p <= Ile_L Then TypPodp(p) = 1
         Next
+        For i As Integer = 1 To 8 : TypSzcze(i) = 0 : Next
         cmbPodpora.Items.Clear() : cmbPrzeslo.Items.Clear()
         For p As Integer = 1 To Ile_L
             If p > 1 Then cmbPodpora.Items.Add(p)

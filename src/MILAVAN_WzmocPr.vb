@@ -67,7 +67,7 @@ Public Class MILAVAN_WzmocPr
             rbtGrubsza.Enabled = False
             rbtDruga.Enabled = False
         End If
-        Wybop = -1
+        Wybop = 0
     End Sub
 
     ''' <summary>

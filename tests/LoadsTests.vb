@@ -64,4 +64,29 @@ Public Class LoadsTests
         Assert.False(Kontynuacja)
     End Sub
 
+    <Fact>
+    Public Sub GeometryNextDropsSupportTypesLeftFromAnEarlierPass()
+        Blacha36()
+        Uw_cwl = 0 : Kontynuacja = True : Perfo = 2 : Podwoj = 1
+        Dim Raport As String = ""
+        Using f As New MILAVAN_GeomD
+            f.Show()
+            f.rbL3.Checked = True : f.txbL3.Text = "6000"
+            ' Left by an added sheet of span 1 that reached support 2, and by a fixed right end of
+            ' two spans; span 2 has no added sheet.
+            TypPodp(2) = 6 : TypSzcze(1) = 20 : Nr_doda(2) = 0 : TypPodp(3) = 2
+            Okna(Sub() f.btnDalej.PerformClick(),
+                 Sub(o)
+                     If TypeOf o Is MILAVAN_Obciaz Then
+                         CType(o, MILAVAN_Obciaz).dgvObc.Rows(0).SetValues("2", "2", "0", "18000", "1.5")
+                         CType(o, MILAVAN_Obciaz).btnDalej.PerformClick()
+                     ElseIf TypeOf o Is MILAVAN_Wyniki2 Then
+                         Raport = File.ReadAllText(Path.Combine(Application.StartupPath, "BP.wyd"))
+                     End If
+                 End Sub)
+        End Using
+        Assert.Equal({1, 1, 0}, {TypPodp(2), TypPodp(3), TypSzcze(1)})
+        Assert.Contains("2 : (6.7)", Raport) : Assert.Contains("3 : (6.7)", Raport)
+    End Sub
+
 End Class
