@@ -58,6 +58,7 @@ Public Class MILAVAN_WzmocPr
         lblNrprzes.Text = lblNrprzes.Text & " " & Nr_prze_edy
         rbtDruga.Checked = False
         rbtGrubsza.Checked = False
+        rbt1.Checked = False : rbt2.Checked = False : rbt3.Checked = False : rbt4.Checked = False
         grbDodanw.Enabled = False
         ' Reinforcement can only be chosen for a span whose TypPrzes is 1.
         If TypPrzes(Nr_prze_edy) = 1 Then
