@@ -115,12 +115,11 @@ Module MILAVAN_Belka
         Dim Cw As Double = If(Uw_cwl = 1, Ciezar_wl() * If(Tryb = 1, GammaCwla, 1), 0)
         For e As Integer = 1 To NL
             Dim lo As Double = (Wspol_W(e) - Wspol_W(e - 1)) / Ile_odc
-            Dim EI As Double = E_stali * Jstat(e) * 0.00000001
+            Dim ke() As Double = Sztywnosc(E_stali * Jstat(e) * 0.00000001, lo)
             For m As Integer = 1 To Ile_odc
                 Dim s As Integer = (e - 1) * Ile_odc + m
                 Dim a As Double = Wspol_W(e - 1) + (m - 1) * lo
                 Obciazenie_odc(a, lo, Tryb, Cw, Fe, s)
-                Dim ke() As Double = Sztywnosc(EI, lo)
                 Dim d As Integer = 2 * (s - 1)
                 For r As Integer = 0 To 3
                     For c As Integer = r To 3
