@@ -17,12 +17,6 @@ Public Class AnalysisTests
         Ile_qc = 1 : q1c(1) = q : q2c(1) = q : x1q(1) = 0 : x2q(1) = TotalL1 : Wspqc(1) = 1
     End Sub
 
-    Private Shared Sub Licz()
-        Belka_Intrf()
-        BelkaR(0, NP, NL, NR, MG_RR, MG_SW, MG_DS, MG_MP, MG_RE, MG_UG, MG_UGP, MG_MPP)
-        BelkaR(1, NP, NL, NR, MG_RR, MG_SW, MG_DS, MG_MP, MG_RE, MG_UG, MG_UGP, MG_MPP)
-    End Sub
-
     Private Shared Sub Blisko(ByVal Oczekiwane As Double, ByVal Wynik As Double)
         Assert.InRange(Wynik, Oczekiwane - 0.005 * Math.Abs(Oczekiwane), Oczekiwane + 0.005 * Math.Abs(Oczekiwane))
     End Sub

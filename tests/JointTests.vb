@@ -15,10 +15,6 @@ Public Class JointTests
         Array.Copy(Teksty, Msgtxt, Teksty.Length)
     End Sub
 
-    Private Shared Function Raport() As String
-        Return File.ReadAllText(Path.Combine(Application.StartupPath, "BP.wyd"))
-    End Function
-
     <Fact>
     Public Sub LapJointForcesFromTheSupportMoment()
         Belka(5)

@@ -68,7 +68,7 @@ Public Class LoadsTests
     Public Sub GeometryNextDropsSupportTypesLeftFromAnEarlierPass()
         Blacha36()
         Uw_cwl = 0 : Kontynuacja = True : Perfo = 2 : Podwoj = 1
-        Dim Raport As String = ""
+        Dim Tekst As String = ""
         Using f As New MILAVAN_GeomD
             f.Show()
             f.rbL3.Checked = True : f.txbL3.Text = "6000"
@@ -81,12 +81,12 @@ Public Class LoadsTests
                          CType(o, MILAVAN_Obciaz).dgvObc.Rows(0).SetValues("2", "2", "0", "18000", "1.5")
                          CType(o, MILAVAN_Obciaz).btnDalej.PerformClick()
                      ElseIf TypeOf o Is MILAVAN_Wyniki2 Then
-                         Raport = File.ReadAllText(Path.Combine(Application.StartupPath, "BP.wyd"))
+                         Tekst = Raport()
                      End If
                  End Sub)
         End Using
         Assert.Equal({1, 1, 0}, {TypPodp(2), TypPodp(3), TypSzcze(1)})
-        Assert.Contains("2 : (6.7)", Raport) : Assert.Contains("3 : (6.7)", Raport)
+        Assert.Contains("2 : (6.7)", Tekst) : Assert.Contains("3 : (6.7)", Tekst)
     End Sub
 
 End Class

@@ -1,27 +1,9 @@
 Public Class ReportTests
     Inherits Srodowisko
 
-    Private Shared Function Raport() As String
-        Return File.ReadAllText(Path.Combine(Application.StartupPath, "BP.wyd"))
-    End Function
-
-    ''' <summary>Two spans of 5000 mm under 2 kN/m2 on the sheet T135 1.00 (tables of BP36), analysed.</summary>
-    Private Shared Sub Belka()
-        Blacha36()
-        Jezyk = 1 : JezykL = 1 : Uw_cwl = 0 : Ile_L = 2 : L(1) = 5000 : L(2) = 5000 : TotalL1 = 10000
-        For p As Integer = 1 To 8
-            TypPodp(p) = 1 : TypPrzes(p) = 1 : Jy(p) = Jk(3) : DoW2Z(p) = 0
-        Next
-        TypPodp(9) = 1
-        Ile_qc = 1 : q1c(1) = 2 : q2c(1) = 2 : x1q(1) = 0 : x2q(1) = 10000 : Wspqc(1) = 1
-        Belka_Intrf()
-        BelkaR(0, NP, NL, NR, MG_RR, MG_SW, MG_DS, MG_MP, MG_RE, MG_UG, MG_UGP, MG_MPP)
-        BelkaR(1, NP, NL, NR, MG_RR, MG_SW, MG_DS, MG_MP, MG_RE, MG_UG, MG_UGP, MG_MPP)
-    End Sub
-
     <Fact>
     Public Sub ReportHoldsTheRatiosOfTheAnalysisAndTheTables()
-        Belka()
+        Dwa_przesla(2) : Licz()                                    ' two spans of 5000 mm under 2 kN/m2
         File.Delete(Path.Combine(Application.StartupPath, "$a2.emf"))
         Using f As New MILAVAN_Wyniki2
             f.Show()

@@ -1,10 +1,6 @@
 Public Class SingleSheetTests
     Inherits Srodowisko
 
-    Private Shared Function Raport() As String
-        Return File.ReadAllText(Path.Combine(Application.StartupPath, "BP.wyd"))
-    End Function
-
     <Fact>
     Public Sub CustomPlainSheetGoesThroughGeomPToTheReport()
         Dim Opisy As List(Of String), Typy As String = ""

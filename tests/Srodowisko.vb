@@ -26,6 +26,32 @@ Public MustInherit Class Srodowisko
         Next
     End Sub
 
+    ''' <summary>
+    ''' Two spans of 5000 mm under q kN/m2 on the sheet Blacha36 (tables of BP36), pinned at every
+    ''' support, with no self weight; not yet analysed.
+    ''' </summary>
+    Protected Shared Sub Dwa_przesla(ByVal q As Single)
+        Blacha36()
+        Jezyk = 1 : JezykL = 1 : Uw_cwl = 0 : Ile_L = 2 : L(1) = 5000 : L(2) = 5000 : TotalL1 = 10000
+        For p As Integer = 1 To 8
+            TypPodp(p) = 1 : TypPrzes(p) = 1 : Jy(p) = Jk(3) : DoW2Z(p) = 0
+        Next
+        TypPodp(9) = 1
+        Ile_qc = 1 : q1c(1) = q : q2c(1) = q : x1q(1) = 0 : x2q(1) = TotalL1 : Wspqc(1) = 1
+    End Sub
+
+    ''' <summary>Lays the nodes and solves the beam for characteristic and design loads, as the geometry forms do.</summary>
+    Protected Shared Sub Licz()
+        Belka_Intrf()
+        BelkaR(0, NP, NL, NR, MG_RR, MG_SW, MG_DS, MG_MP, MG_RE, MG_UG, MG_UGP, MG_MPP)
+        BelkaR(1, NP, NL, NR, MG_RR, MG_SW, MG_DS, MG_MP, MG_RE, MG_UG, MG_UGP, MG_MPP)
+    End Sub
+
+    ''' <summary>The text of the last report the program wrote, BP.wyd.</summary>
+    Protected Shared Function Raport() As String
+        Return File.ReadAllText(Path.Combine(Application.StartupPath, "BP.wyd"))
+    End Function
+
     ''' <summary>Clicks a control that has no PerformClick, as a user would.</summary>
     Protected Shared Sub Kliknij(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
