@@ -876,7 +876,7 @@ Public Class MILAVAN_Wyniki2
                 Akty = Akty + 4.5
             Case 2
                 'Kryterium 2 Moment - kombinacje graniczne
-                M1_W(If(Num = 1, 1, NP)) = M1 : M2_W(If(Num = 1, 1, NP)) = M2
+                M1_W(MG_RR(Num)) = M1 : M2_W(MG_RR(Num)) = M2
 
                 kan.WriteLine("3,5.," & NaszFor(Akty, "##0.0") & ",1,1.6,3.4,1.,0.,0,0,0,400,5")
                 kan.WriteLine(Numer & "(6.7)          |M")
@@ -1304,7 +1304,7 @@ Public Class MILAVAN_Wyniki2
                     Case 2
                         R1 = R_Rdw
                         Call Warunki(1, 1)
-                        M1 = Mp_Rdw : M2 = M_Rd
+                        M1 = Mp_Rdw : M2 = M_Rdw
                         Call Warunki(2, 1) : Call Warunki(3, 1)
                     Case 3
                     Case 4
@@ -1389,16 +1389,18 @@ Public Class MILAVAN_Wyniki2
                             End If
                         End If
 
-                        ' When Jstat(i − 1) <= Jstat(Lic1), the resistances follow TypPrzes of
+                        ' When Jstat(i − 1) <= Jstat(i), the resistances follow TypPrzes of
                         ' span Lic1 − 1; otherwise they follow TypPrzes of span Lic1.
-                        If Jstat(i - 1) <= Jstat(Lic1) Then
+                        If Jstat(i - 1) <= Jstat(i) Then
                             Select Case TypPrzes(Lic1 - 1)
                                 Case 1
                                     If TypSzcze(Lic1) = 0 Or TypSzcze(Lic1) = 20 Then
                                         R1 = RB_Rd
 
+                                        ' Warunki itself takes the reaction row one up when
+                                        ' TypPodp(1) = 3, so the support number goes in either way.
                                         If TypPodp(1) = 3 Then
-                                            Call Warunki(1, Lic1 - 1)
+                                            Call Warunki(1, Lic1)
                                         Else
                                             Call Warunki(1, Lic1)
                                         End If
@@ -1428,12 +1430,12 @@ Public Class MILAVAN_Wyniki2
                                             R1 = RB_Rd
 
                                             If TypPodp(1) = 3 Then
-                                                Call Warunki(1, Lic1 - 1)
+                                                Call Warunki(1, Lic1)
                                             Else
                                                 Call Warunki(1, Lic1)
                                             End If
 
-                                            M1 = Mp_Rd : M2 = M_Rd + M_Rdw
+                                            M1 = Mp_Rd : M2 = M_Rd
                                             Call Warunki(20, i) 'OSR
                                             Call Warunki2(30, i, Lic1)
                                         Else
@@ -1445,8 +1447,8 @@ Public Class MILAVAN_Wyniki2
                                             Call Warunki2(30, i, Lic1)
                                         End If
                                     Else
-                                        If TypSzcze(Lic1) = 0 Or TypSzcze(Lic1) = 10 Then
-                                            Call WartosciWz(Nr_doda(i - 1))
+                                        If TypSzcze(Lic1) = 0 Or TypSzcze(Lic1) = 20 Then
+                                            Call WartosciWz(Nr_doda(Lic1 - 1))
                                             R1 = RB_Rd + RB_Rdw
                                             Call Warunki(1, Lic1)
                                             M1 = Mp_Rd + Mp_Rdw : M2 = M_Rd + M_Rdw
@@ -1474,7 +1476,7 @@ Public Class MILAVAN_Wyniki2
                                     R1 = RB_Rd
 
                                     If TypPodp(1) = 3 Then
-                                        Call Warunki(1, Lic1 - 1)
+                                        Call Warunki(1, Lic1)
                                     Else
                                         Call Warunki(1, Lic1)
                                     End If
@@ -1495,13 +1497,13 @@ Public Class MILAVAN_Wyniki2
                                             R1 = RB_Rd
 
                                             If TypPodp(1) = 3 Then
-                                                Call Warunki(1, Lic1 - 1)
+                                                Call Warunki(1, Lic1)
                                             Else
                                                 Call Warunki(1, Lic1)
                                             End If
 
                                             M1 = Mp_Rd : M2 = M_Rd
-                                            Call Warunki(20, Lic1) 'OSR
+                                            Call Warunki(20, i) 'OSR
                                             Call Warunki2(30, i, Lic1)
                                         Else
                                             Call WartosciWz(Nr_doda(Lic1 - 1))
@@ -1646,7 +1648,8 @@ Public Class MILAVAN_Wyniki2
             Next i
         End If
         Numer = Format(NP, "##0") & " : "
-        ' NRK is the reaction row of the last support, one higher when TypPodp(1) = 3.
+        ' NRK is the support number that Warunki case 1 takes for the last support, one higher when
+        ' TypPodp(1) = 3, as that case moves the row up itself; cases 2 and 3 read row NR directly.
         If TypPodp(1) = 3 Then
             NRK = NR + 1
         Else
@@ -1663,7 +1666,7 @@ Public Class MILAVAN_Wyniki2
                         R1 = R_Rd
                         Call Warunki(1, NRK)
                         M1 = Mp_Rd : M2 = M_Rd
-                        Call Warunki(2, NRK) : Call Warunki(3, NR)
+                        Call Warunki(2, NR) : Call Warunki(3, NR)
                     Case 4
                         R1 = R2_Rd
                         Call Warunki(1, NRK)
@@ -1680,7 +1683,7 @@ Public Class MILAVAN_Wyniki2
                         R1 = R_Rdw
                         Call Warunki(1, NRK)
                         M1 = Mp_Rdw : M2 = M_Rdw
-                        Call Warunki(2, NRK) : Call Warunki(3, NR)
+                        Call Warunki(2, NR) : Call Warunki(3, NR)
                     Case 4
                         R1 = R2_Rdw
                         Call Warunki(1, NRK)
@@ -1696,7 +1699,7 @@ Public Class MILAVAN_Wyniki2
                         R1 = R_Rd + R_Rdw
                         Call Warunki(1, NRK)
                         M1 = Mp_Rd + Mp_Rdw : M2 = M_Rd + M_Rdw
-                        Call Warunki(2, NRK) : Call Warunki(3, NRK)
+                        Call Warunki(2, NR) : Call Warunki(3, NR)
                     Case 4
                         R1 = R_Rdw + R2_Rd
                         Call Warunki(1, NRK)

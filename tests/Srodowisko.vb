@@ -34,7 +34,7 @@ Public MustInherit Class Srodowisko
         Blacha36()
         Jezyk = 1 : JezykL = 1 : Uw_cwl = 0 : Ile_L = 2 : L(1) = 5000 : L(2) = 5000 : TotalL1 = 10000
         For p As Integer = 1 To 8
-            TypPodp(p) = 1 : TypPrzes(p) = 1 : Jy(p) = Jk(3) : DoW2Z(p) = 0
+            TypPodp(p) = 1 : TypPrzes(p) = 1 : Jy(p) = Jk(3) : DoW2Z(p) = 0 : TypSzcze(p) = 0
         Next
         TypPodp(9) = 1
         Ile_qc = 1 : q1c(1) = q : q2c(1) = q : x1q(1) = 0 : x2q(1) = TotalL1 : Wspqc(1) = 1
