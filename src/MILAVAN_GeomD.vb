@@ -52,6 +52,7 @@ Public Class MILAVAN_GeomD
     ' --- DALEJ ---
     Private Sub btnDalej_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDalej.Click
         Pierwsza_Geo()
+        If Not WyjscieSng Then Exit Sub
         ' When Kontynuacja is False, as btnWroc leaves it, this click only re-reads the lengths
         ' and re-arms the flag; the next click goes on.
         If Kontynuacja = False Then
@@ -113,10 +114,14 @@ Public Class MILAVAN_GeomD
     Private Sub Pierwsza_Geo()
         Dim i As UInteger
         ' -----------------------------
-        For i = 1 To 8
-            ' All eight boxes are read, hidden ones too; empty, non-numeric or negative text makes
-            ' CUInt throw.
-            L(i) = CUInt(WartL(i).Text)
+        For i = 1 To Ile_L
+            ' Only the shown boxes are read. CzytajSng reports text it cannot read; such a box, an
+            ' empty one or a length not above 0 keeps L(i), takes the focus and leaves WyjscieSng
+            ' False, which stops Dalej.
+            Dim Dlugosc As Single = CzytajSng(WartL(i).Text)
+            If Dlugosc <= 0 Then WyjscieSng = False
+            If Not WyjscieSng Then WartL(i).Focus() : Exit For
+            L(i) = Dlugosc
         Next
         ' ---
         For i = 2 To 8

@@ -76,6 +76,7 @@ Partial Public Class MILAVAN_GeomP
   Private Sub btnDalej_Click(sender As System.Object, e As System.EventArgs) Handles btnDalej.Click
 
     Pierwsza_Geo()
+    If Not WyjscieSng Then Exit Sub
     ' A false flag left by an earlier step cancels only this click, then is set back to True so
     ' the next click proceeds.
     If Kontynuacja = False Then
@@ -141,10 +142,14 @@ Partial Public Class MILAVAN_GeomP
 
   Private Sub Pierwsza_Geo()
     Dim i As UInteger
-    For i = 1 To 8
-      ' All eight boxes are read, hidden ones too. Each must hold a non-negative whole number,
-      ' because CUInt throws on empty or non-numeric text.
-      L(i) = CUInt(WartL(i).Text)
+    For i = 1 To Ile_L
+      ' Only the shown boxes are read. CzytajSng reports text it cannot read; such a box, an empty
+      ' one or a length not above 0 keeps L(i), takes the focus and leaves WyjscieSng False, which
+      ' stops Dalej.
+      Dim Dlugosc As Single = CzytajSng(WartL(i).Text)
+      If Dlugosc <= 0 Then WyjscieSng = False
+      If Not WyjscieSng Then WartL(i).Focus() : Exit For
+      L(i) = Dlugosc
     Next
     ' This starts at 2, so the first length box always stays visible.
     For i = 2 To 8

@@ -61,7 +61,9 @@ Public Class DoubledSheetTests
             Assert.Equal("t = 1.00 + 0.75 mm", f.lblGrub.Text)
             f.rbL3.Checked = True
             Assert.True(f.txbL3.Visible) : Assert.False(f.txbL4.Visible)
-            f.txbL1.Text = "4000" : f.txbL2.Text = "5000" : f.txbL3.Text = "4500"
+            f.txbL1.Text = "4000" : f.txbL2.Text = ""
+            Assert.Empty(Okna(Sub() f.btnDalej.PerformClick()))       ' an empty span goes no further
+            f.txbL2.Text = "5000" : f.txbL3.Text = "4500"
             f.btnOdswiez.PerformClick()
             Assert.Equal("Σ L = 13 500 mm", f.lblTotal.Text)
             f.btnZmienL.PerformClick()                                 ' left end: pinned -> fixed
@@ -79,6 +81,12 @@ Public Class DoubledSheetTests
             Assert.Equal(2, TypPodp(1))
         End Using
         Assert.Equal(CSng(273 + 200), Jy(1))
+        Using f As New MILAVAN_GeomP                                   ' spans of 0 mm are refused too
+            f.Show()
+            f.txbL1.Text = "0" : f.txbL2.Text = "0" : f.txbL3.Text = "0"
+            Assert.Empty(Okna(Sub() f.btnDalej.PerformClick()))
+            Assert.Equal(4000, L(1))
+        End Using
     End Sub
 
 End Class
