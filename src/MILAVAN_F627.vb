@@ -29,10 +29,12 @@ Public Class MILAVAN_F627
         PrintLine(1, "-20,0.85,0.4, 0.9")
         PrintLine(1, Application.StartupPath + "\BP.wyd")
         FileClose(1)
-        Shell("""" & Application.StartupPath + "\W98_prt.exe"" " & " """ & Application.StartupPath + "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
-        Dim fs As New System.IO.FileStream(Application.StartupPath + "\$a2.emf", System.IO.FileMode.Open, System.IO.FileAccess.Read)
-        PictureBox1.Image = Image.FromStream(fs)
-        fs.Close()
+        IO.File.Delete(Application.StartupPath + "\$a2.emf")
+        If Shell("""" & Application.StartupPath + "\W98_prt.exe"" " & " """ & Application.StartupPath + "\W_KK.txt""", AppWinStyle.Hide, True, 10000) = 0 And IO.File.Exists(Application.StartupPath + "\$a2.emf") Then
+            Dim fs As New System.IO.FileStream(Application.StartupPath + "\$a2.emf", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+            PictureBox1.Image = Image.FromStream(fs)
+            fs.Close()
+        End If
     End Sub
 
     ''' <summary>Writes one report row at Akty: five columns 30 mm apart from x = 10 mm.</summary>

@@ -40,11 +40,14 @@ Public Class MILAVAN_Wyniki2
         PrintLine(1, Application.StartupPath & "\BP.wyd")
         PrintLine(1, Application.StartupPath & "\BP1.wyd")
         FileClose(1)
+        File.Delete(Application.StartupPath & "\$a2.emf")
         Nr_t = Shell("""" & Application.StartupPath & _
                "\W98_prt.exe""  """ & Application.StartupPath & "\W_KK.txt""", vbHide, True, 10000)
-        fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
-        Picture2.Image = Image.FromStream(fs)
-        fs.Close()
+        If Nr_t = 0 And File.Exists(Application.StartupPath & "\$a2.emf") Then
+            fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
+            Picture2.Image = Image.FromStream(fs)
+            fs.Close()
+        End If
 
         FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output)
         PrintLine(1, "3, 0.85, 0.4, 0.9")
@@ -153,12 +156,16 @@ Public Class MILAVAN_Wyniki2
         PrintLine(1, Application.StartupPath & "\BP1.wyd")
         FileClose(1)
         ' The report must already be rebuilt, and this run must finish before $a2.emf is read.
-        ' Shell waits up to 10000 ms; after a timeout it returns while W98_prt is still running.
+        ' Shell waits up to 10000 ms and gives 0 only when W98_prt has ended by then; the picture,
+        ' removed before the run, is read only then and only if the run wrote it anew.
+        File.Delete(Application.StartupPath & "\$a2.emf")
         Nr_t = Shell("""" & Application.StartupPath & _
                 "\W98_prt.exe""  """ & Application.StartupPath & "\W_KK.txt""", vbHide, True, 10000)
-        fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
-        Picture2.Image = Image.FromStream(fs)
-        fs.Close()
+        If Nr_t = 0 And File.Exists(Application.StartupPath & "\$a2.emf") Then
+            fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
+            Picture2.Image = Image.FromStream(fs)
+            fs.Close()
+        End If
 
         FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output)
         PrintLine(1, "3, 0.85, 0.4, 0.9")
@@ -188,11 +195,14 @@ Public Class MILAVAN_Wyniki2
         PrintLine(1, Application.StartupPath & "\BP.wyd")
         PrintLine(1, Application.StartupPath & "\BP1.wyd")
         FileClose(1)
+        File.Delete(Application.StartupPath & "\$a2.emf")
         Nr_t = Shell("""" & Application.StartupPath & _
                "\W98_prt.exe""  """ & Application.StartupPath & "\W_KK.txt""", vbHide, True, 10000)
-        fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
-        Picture2.Image = Image.FromStream(fs)
-        fs.Close()
+        If Nr_t = 0 And File.Exists(Application.StartupPath & "\$a2.emf") Then
+            fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
+            Picture2.Image = Image.FromStream(fs)
+            fs.Close()
+        End If
 
         FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output)
         PrintLine(1, "3, 0.85, 0.4, 0.9")

@@ -39,15 +39,18 @@ Public Class MILAVAN_Wyniki_Uci
 
         End Select
 
-        ' Waits at most 10000 ms for the helper; after that the code goes on and opens $a2.emf
-        ' whether or not the helper has finished.
+        ' Waits at most 10000 ms for the helper, and gives 0 only when it has ended by then; the
+        ' picture, removed before the run, is opened only then and only if the helper wrote it.
+        File.Delete(Application.StartupPath & "\$a2.emf")
         Dim wynik1 As Integer = Shell("""" & Application.StartupPath & "\W98_prt.exe""  """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
 
 
         'obraz Emf od razu
-        fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
-        PictureBox1.Image = Image.FromStream(fs)
-        fs.Close()
+        If wynik1 = 0 And File.Exists(Application.StartupPath & "\$a2.emf") Then
+            fs = New FileStream(Application.StartupPath & "\$a2.emf", FileMode.Open, FileAccess.Read)
+            PictureBox1.Image = Image.FromStream(fs)
+            fs.Close()
+        End If
 
         ' This second helper run happens only after the picture has been read, and W_KK.txt is
         ' overwritten with a new first field.

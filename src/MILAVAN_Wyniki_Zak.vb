@@ -20,11 +20,15 @@ Public Class MILAVAN_Wyniki_Zak
         PrintLine(1, Application.StartupPath + "\BP.wyd")
         FileClose(1)
         ' With Wait set, Shell returns 0 only if the tool exits within 10 seconds; otherwise it
-        ' returns the process ID and the next line opens whatever $a2.emf is already on disk.
+        ' returns the process ID. The picture, removed before the run, is read only after a run
+        ' that ended in time and wrote it anew.
+        File.Delete(Application.StartupPath + "\$a2.emf")
         Dim ret As Integer = Shell("""" & Application.StartupPath + "\W98_prt.exe"" " & " """ & Application.StartupPath + "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
-        fs = New System.IO.FileStream(Application.StartupPath + "\$a2.emf", System.IO.FileMode.Open, System.IO.FileAccess.Read)
-        PictureBox1.Image = Image.FromStream(fs)
-        fs.Close()
+        If ret = 0 And File.Exists(Application.StartupPath + "\$a2.emf") Then
+            fs = New System.IO.FileStream(Application.StartupPath + "\$a2.emf", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+            PictureBox1.Image = Image.FromStream(fs)
+            fs.Close()
+        End If
 
         ' This second run happens after the preview is shown, and none of its output is read here.
         FileOpen(1, Application.StartupPath + "\W_KK.txt", OpenMode.Output)
@@ -49,11 +53,14 @@ Public Class MILAVAN_Wyniki_Zak
         PrintLine(1, Application.StartupPath + "\" + "BP.wyd")
         PrintLine(1, Application.StartupPath + "\" + "BP1.wyd")
         FileClose(1)
+        File.Delete(Application.StartupPath + "\$a1.emf")
         Dim ret As Integer = Shell("""" & Application.StartupPath + "\W98_prt.exe"" " & " """ & Application.StartupPath + "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
         ' This run reads $a1.emf, not the $a2.emf used by the load preview.
-        fs = New System.IO.FileStream(Application.StartupPath + "\$a1.emf", System.IO.FileMode.Open, System.IO.FileAccess.Read)
-        PictureBox1.Image = Image.FromStream(fs)
-        fs.Close()
+        If ret = 0 And File.Exists(Application.StartupPath + "\$a1.emf") Then
+            fs = New System.IO.FileStream(Application.StartupPath + "\$a1.emf", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+            PictureBox1.Image = Image.FromStream(fs)
+            fs.Close()
+        End If
     End Sub
 
     Private Sub tbPrintW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbPrintW.Click
@@ -62,10 +69,13 @@ Public Class MILAVAN_Wyniki_Zak
         PrintLine(1, Application.StartupPath + "\" + "BP.wyd")
         PrintLine(1, Application.StartupPath + "\" + "BP1.wyd")
         FileClose(1)
+        File.Delete(Application.StartupPath + "\$a1.emf")
         Dim ret As Integer = Shell("""" & Application.StartupPath + "\W98_prt.exe"" " & " """ & Application.StartupPath + "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
-        fs = New System.IO.FileStream(Application.StartupPath + "\$a1.emf", System.IO.FileMode.Open, System.IO.FileAccess.Read)
-        PictureBox1.Image = Image.FromStream(fs)
-        fs.Close()
+        If ret = 0 And File.Exists(Application.StartupPath + "\$a1.emf") Then
+            fs = New System.IO.FileStream(Application.StartupPath + "\$a1.emf", System.IO.FileMode.Open, System.IO.FileAccess.Read)
+            PictureBox1.Image = Image.FromStream(fs)
+            fs.Close()
+        End If
     End Sub
 
     Private Sub tbWroc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbWroc.Click

@@ -29,12 +29,19 @@ Public Class ReportTests
                      CType(o, MILAVAN_Koment).btnDalej.PerformClick()
                  End Sub)
             Assert.Contains("Warehouse 7", Raport())
+            Assert.True(File.Exists(Path.Combine(Application.StartupPath, "$a2.emf")))   ' the preview drawn anew
             Okna(Sub() f.tbLogo.PerformClick(),
                  Sub(o)
                      CType(o, MILAVAN_logo).rbtLogo3.Checked = True
                      CType(o, MILAVAN_logo).btnDalej.PerformClick()
                  End Sub)
             Assert.Contains("\Logos\BPlogow.bmp", Raport())
+            Assert.True(File.Exists(Path.Combine(Application.StartupPath, "$a2.emf")))
+            For Each Przycisk In {f.tbPrint, f.tbPrintW, f.tbEMF}                 ' each has W98_prt read its W_KK.txt
+                File.Delete(Path.Combine(Application.StartupPath, "$a1.emf"))
+                Przycisk.PerformClick()
+                Assert.True(File.Exists(Path.Combine(Application.StartupPath, "$a1.emf")), Przycisk.Name)
+            Next
             f.tbExit.PerformClick()
         End Using
         Assert.Equal(5, Tryb_powrotu) : Assert.False(Kontynuacja)
