@@ -54,8 +54,8 @@ Public Class MILAVAN2_DanebcD
         ' as the Select Case, so Jezyk must stay within 0-4.
         btnDalej.Image = imlPrzyciski.Images(Jezyk) 'dalej
         btnExit.Image = imlPrzyciski.Images(5 + Jezyk) 'wyjście
-        ' Int drops the fraction, so 120.7 shows as "120" and is saved back as 120.
-        txbB.Text = Format(Int(b))
+        ' Shown with its fraction, so 120.7 is read back as 120.7.
+        txbB.Text = Format(b)
         If Pozytyw = True Then rbtPozytyw.Checked = True Else rbtNegatyw.Checked = True
         If StalW(1) = 1 Then rbtS250.Checked = True
         If StalW(2) = 1 Then rbtS280.Checked = True

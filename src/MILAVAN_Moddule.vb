@@ -27,7 +27,7 @@ Module MILAVAN_Moddule
         Else
             zmiana = 1
         End If
-        If Txt = "" Or nrS = " " Then
+        If Txt = "" Or Txt = " " Then
             CzytajSng = 0
             WyjscieSng = False
             Exit Function

@@ -83,8 +83,8 @@ Public Class MILAVAN_Wita
         M_ce(12, 3) = "december"
         M_ce(12, 4) = "Prosinec"
 
-        ' JezykL 0 and 1 share the first logo, and 2 to 4 map one index lower. pctLogo_Click
-        ' instead uses JezykL directly as the image index.
+        ' JezykL 0 and 1 share the first logo, and 2 to 4 map one index lower, as in
+        ' pctLogo_Click.
         Select Case MILAVAN_Moddule.JezykL
             Case 0, 1
                 Me.pctLogo.Image = imlLogo.Images(0)
@@ -130,55 +130,58 @@ Public Class MILAVAN_Wita
         ' File number 1 is fixed; btnExit relies on FileClose() with no arguments closing every
         ' file opened this way.
         FileOpen(1, Application.StartupPath & "\Configs\MILAVAN.cfg", OpenMode.Input)
-        Input(1, MILAVAN_Moddule.Jezyk)      '0-pl,1-gb,2-ru hun cz
-        Input(1, MILAVAN_Moddule.JezykL)     '0-pl,1-gb,2-ru hun cz
-        Input(1, Smiec)                   'translator
-        Input(1, MILAVAN_Moddule.Ile_blachzw)
-        Input(1, MILAVAN_Moddule.Ile_blachzakl)
-        Input(1, Smiec)
-        Input(1, MILAVAN_Moddule.Perfo)   'zmienne odziedziczone
-        Input(1, MILAVAN_Moddule.Zadan)   'zmienne odziedziczone
-        Input(1, Smiec)
-        Input(1, MILAVAN_Moddule.Kod_przes)
-        Input(1, MILAVAN_Moddule.Liczba_przes)
-        Input(1, Smiec)
-        Input(1, MILAVAN_Moddule.LKK)
-        Input(1, Smiec)
-        Input(1, MILAVAN_Moddule.b)
-        Input(1, Smiec)
-        Input(1, MILAVAN_Moddule.Obc_ob)
-        Input(1, Smiec)
-        Input(1, MILAVAN_Moddule.Obc_ch)
-        Input(1, Smiec)         'ugie
-        Input(1, MILAVAN_Moddule.Ugie)
-        Input(1, Smiec)
-        Dim x As UInt32
-        Input(1, x)
-        Input(1, Smiec)
-        ' Only a stored value of exactly 1 turns Pozytyw on; any other number leaves it off.
-        If x = 1 Then
-            MILAVAN_Moddule.Pozytyw = True
-        Else
-            MILAVAN_Moddule.Pozytyw = False
-        End If
-        Input(1, MILAVAN_Moddule.Nagl4)
-        Input(1, MILAVAN_Moddule.Nagl6)
-        Input(1, MILAVAN_Moddule.Fireyes)
-        Input(1, MILAVAN_Moddule.Firelim)
-        Input(1, Smiec)
-        Input(1, MILAVAN_Moddule.Wybr_bla_nr)
-        Input(1, MILAVAN_Moddule.Wybr_t_nr)
-        Input(1, Smiec)
-        Input(1, MILAVAN_Moddule.StalW(1))
-        Input(1, MILAVAN_Moddule.StalW(2))
-        Input(1, MILAVAN_Moddule.StalW(3))
-        Input(1, MILAVAN_Moddule.StalW(4))
-        Input(1, Smiec)
-        Input(1, MILAVAN_Moddule.Uw_cwl)
-        Input(1, MILAVAN_Moddule.GammaCwla)
-        Input(1, Smiec)
-
-        FileClose(1)
+        Try
+            Input(1, MILAVAN_Moddule.Jezyk)      '0-pl,1-gb,2-ru hun cz
+            Input(1, MILAVAN_Moddule.JezykL)     '0-pl,1-gb,2-ru hun cz
+            Input(1, Smiec)                   'translator
+            Input(1, MILAVAN_Moddule.Ile_blachzw)
+            Input(1, MILAVAN_Moddule.Ile_blachzakl)
+            Input(1, Smiec)
+            Input(1, MILAVAN_Moddule.Perfo)   'zmienne odziedziczone
+            Input(1, MILAVAN_Moddule.Zadan)   'zmienne odziedziczone
+            Input(1, Smiec)
+            Input(1, MILAVAN_Moddule.Kod_przes)
+            Input(1, MILAVAN_Moddule.Liczba_przes)
+            Input(1, Smiec)
+            Input(1, MILAVAN_Moddule.LKK)
+            Input(1, Smiec)
+            Input(1, MILAVAN_Moddule.b)
+            Input(1, Smiec)
+            Input(1, MILAVAN_Moddule.Obc_ob)
+            Input(1, Smiec)
+            Input(1, MILAVAN_Moddule.Obc_ch)
+            Input(1, Smiec)         'ugie
+            Input(1, MILAVAN_Moddule.Ugie)
+            Input(1, Smiec)
+            Dim x As UInt32
+            Input(1, x)
+            Input(1, Smiec)
+            ' Only a stored value of exactly 1 turns Pozytyw on; any other number leaves it off.
+            If x = 1 Then
+                MILAVAN_Moddule.Pozytyw = True
+            Else
+                MILAVAN_Moddule.Pozytyw = False
+            End If
+            Input(1, MILAVAN_Moddule.Nagl4)
+            Input(1, MILAVAN_Moddule.Nagl6)
+            Input(1, MILAVAN_Moddule.Fireyes)
+            Input(1, MILAVAN_Moddule.Firelim)
+            Input(1, Smiec)
+            Input(1, MILAVAN_Moddule.Wybr_bla_nr)
+            Input(1, MILAVAN_Moddule.Wybr_t_nr)
+            Input(1, Smiec)
+            Input(1, MILAVAN_Moddule.StalW(1))
+            Input(1, MILAVAN_Moddule.StalW(2))
+            Input(1, MILAVAN_Moddule.StalW(3))
+            Input(1, MILAVAN_Moddule.StalW(4))
+            Input(1, Smiec)
+            Input(1, MILAVAN_Moddule.Uw_cwl)
+            Input(1, MILAVAN_Moddule.GammaCwla)
+            Input(1, Smiec)
+        Finally
+            ' A short or unreadable file still leaves file number 1 closed.
+            FileClose(1)
+        End Try
 
     End Sub
     Sub Adapta()
@@ -257,7 +260,7 @@ Public Class MILAVAN_Wita
         MILAVAN_Moddule.JezykL = MILAVAN_Moddule.JezykL + 1
         If MILAVAN_Moddule.JezykL = 1 Then MILAVAN_Moddule.JezykL = 2
         If MILAVAN_Moddule.JezykL = 5 Then MILAVAN_Moddule.JezykL = 0
-        Me.pctLogo.Image = imlLogo.Images(MILAVAN_Moddule.JezykL)
+        Me.pctLogo.Image = imlLogo.Images(Math.Max(0, MILAVAN_Moddule.JezykL - 1))
 
     End Sub
 

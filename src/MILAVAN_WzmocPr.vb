@@ -7,7 +7,7 @@ Public Class MILAVAN_WzmocPr
     Dim Tryb_wzmoc As UInt16 = 0
     Dim Nr_t_dol, Nr_t_gor As Integer
     ''' <summary>
-    ''' Set to 1 by any placement option; reset to -1 on each load.
+    ''' Set to 1 by any placement option; reset to 0 on each load.
     ''' </summary>
     Dim Wybop As Integer
 

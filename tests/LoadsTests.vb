@@ -52,6 +52,13 @@ Public Class LoadsTests
             f.cmbPrzeslo.SelectedIndex = 1
             Dim Opisy = Okna(Sub() f.btnWzmoc.PerformClick(),
                              Sub(o)
+                                 CType(o, MILAVAN_WzmocPr).rbtDruga.Checked = True     ' no placement chosen
+                                 CType(o, MILAVAN_WzmocPr).btnDalej.PerformClick()
+                             End Sub)
+            Assert.Equal({"Reinforced span II", "Attention: Specify details!"}, Opisy)
+            Assert.Equal(1, TypPrzes(2))
+            Opisy = Okna(Sub() f.btnWzmoc.PerformClick(),
+                             Sub(o)
                                  Dim w = CType(o, MILAVAN_WzmocPr)
                                  w.rbtGrubsza.Checked = True
                                  w.cmbGrubosci.SelectedIndex = 1
