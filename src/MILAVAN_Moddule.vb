@@ -76,7 +76,6 @@ ble:
     Public Nos_lacz, Nos_lacz1, Nos_lacz2, Nos_lacz3, Muc, Quc, t_do_lacz, t_do_lacz2, t1A, t2B, t3P, t3L, MomZak, SipZak1, SipZak2 As Single
     Public NrParam As Integer
     Public Licz_podp As Object
-    Private Const Ctrl As String = vbCrLf
     Public Const rad As Double = 57.2957795130823
 
     Public b_poza(45) As Boolean
@@ -336,8 +335,8 @@ ble:
         Else
             PrintLine(1, "0", "Negatyw")
         End If
-        Print(1, Nagl4 & Ctrl)
-        Print(1, Nagl6 & Ctrl)
+        Print(1, Nagl4 & vbCrLf)
+        Print(1, Nagl6 & vbCrLf)
         PrintLine(1, Fireyes, NaszFor(Firelim, "###0.0"), "Fire")
         PrintLine(1, Int(Wybr_bla_nr), Int(Wybr_t_nr), "Wybrana_blacha&grub")
         PrintLine(1, Int(StalW(1)), Int(StalW(2)), Int(StalW(3)), Int(StalW(4)), "Stal")

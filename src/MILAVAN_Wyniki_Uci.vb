@@ -1,6 +1,5 @@
 Imports System.Math
 Imports System.IO
-Imports System.IO.MemoryStream
 Imports System.Drawing
 
 ''' <summary>
@@ -16,9 +15,9 @@ Public Class MILAVAN_Wyniki_Uci
         ZapisUci_dlaW98()
 
         'tekst formularza
-        FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
-        Print(1, "-20,0.85,0.4, 0.9" & Chr(13) & Chr(10))
-        Print(1, Application.StartupPath & "\BP.wyd" & Chr(13) & Chr(10))
+        FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output)
+        Print(1, "-20,0.85,0.4, 0.9" & vbCrLf)
+        Print(1, Application.StartupPath & "\BP.wyd" & vbCrLf)
         FileClose(1)
         ' A Jezyk outside 0 to 4 leaves the designer title "MILAVAN".
         Select Case Jezyk
@@ -54,9 +53,9 @@ Public Class MILAVAN_Wyniki_Uci
 
         ' This second helper run happens only after the picture has been read, and W_KK.txt is
         ' overwritten with a new first field.
-        FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
-        Print(1, "3,0.85,0.4, 0.9" & Chr(13) & Chr(10))
-        Print(1, Application.StartupPath & "\BP.wyd" & Chr(13) & Chr(10))
+        FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output)
+        Print(1, "3,0.85,0.4, 0.9" & vbCrLf)
+        Print(1, Application.StartupPath & "\BP.wyd" & vbCrLf)
         FileClose(1)
         Dim wynik As Integer = Shell("""" & Application.StartupPath & "\W98_prt.exe""  """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
 
@@ -66,10 +65,10 @@ Public Class MILAVAN_Wyniki_Uci
 
         ' FileClose must come before Shell so the helper reads a complete W_KK.txt;
         ' OpenMode.Output truncates the previous contents.
-        FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
-        Print(1, "2, 0.85, 0.4, 0.9" & Chr(13) & Chr(10))
-        Print(1, Application.StartupPath & "\BP.wyd" & Chr(13) & Chr(10))
-        Print(1, Application.StartupPath & "\BP1.wyd" & Chr(13) & Chr(10))
+        FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output)
+        Print(1, "2, 0.85, 0.4, 0.9" & vbCrLf)
+        Print(1, Application.StartupPath & "\BP.wyd" & vbCrLf)
+        Print(1, Application.StartupPath & "\BP1.wyd" & vbCrLf)
         FileClose(1)
         Dim wynik As Integer = Shell("""" & Application.StartupPath & "\W98_prt.exe""  """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
 
@@ -78,10 +77,10 @@ Public Class MILAVAN_Wyniki_Uci
 
     Private Sub tbPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbPrint.Click
 
-        FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
-        Print(1, "-1, 0.85, 0.4, 0.9" & Chr(13) & Chr(10))
-        Print(1, Application.StartupPath & "\BP.wyd" & Chr(13) & Chr(10))
-        Print(1, Application.StartupPath & "\BP1.wyd" & Chr(13) & Chr(10))
+        FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output)
+        Print(1, "-1, 0.85, 0.4, 0.9" & vbCrLf)
+        Print(1, Application.StartupPath & "\BP.wyd" & vbCrLf)
+        Print(1, Application.StartupPath & "\BP1.wyd" & vbCrLf)
         FileClose(1)
         Dim wynik As Integer = Shell("""" & Application.StartupPath & "\W98_prt.exe""  """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
 
@@ -89,10 +88,10 @@ Public Class MILAVAN_Wyniki_Uci
 
     Private Sub tbPrintW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbPrintW.Click
         'drukowanie przez windows
-        FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
-        Print(1, "1, 0.85, 0.4, 0.9" & Chr(13) & Chr(10))
-        Print(1, Application.StartupPath & "\BP.wyd" & Chr(13) & Chr(10))
-        Print(1, Application.StartupPath & "\BP1.wyd" & Chr(13) & Chr(10))
+        FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output)
+        Print(1, "1, 0.85, 0.4, 0.9" & vbCrLf)
+        Print(1, Application.StartupPath & "\BP.wyd" & vbCrLf)
+        Print(1, Application.StartupPath & "\BP1.wyd" & vbCrLf)
         FileClose(1)
         Dim wynik As Integer = Shell("""" & Application.StartupPath & "\W98_prt.exe""  """ & Application.StartupPath & "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
 

@@ -41,8 +41,8 @@ Public Class MILAVAN_Wyniki_Zak
     Private Sub tbEMF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbEMF.Click
         FileOpen(1, Application.StartupPath + "\W_KK.txt", OpenMode.Output)
         PrintLine(1, "2, 0.85, 0.4, 0.9")
-        PrintLine(1, Application.StartupPath + "\" + "BP.wyd")
-        PrintLine(1, Application.StartupPath + "\" + "BP1.wyd")
+        PrintLine(1, Application.StartupPath + "\BP.wyd")
+        PrintLine(1, Application.StartupPath + "\BP1.wyd")
         FileClose(1)
         Dim ret As Integer = Shell("""" & Application.StartupPath + "\W98_prt.exe"" " & " """ & Application.StartupPath + "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
     End Sub
@@ -50,8 +50,8 @@ Public Class MILAVAN_Wyniki_Zak
     Private Sub tbPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbPrint.Click
         FileOpen(1, Application.StartupPath + "\W_KK.txt", OpenMode.Output)
         PrintLine(1, "-1, 0.85, 0.4, 0.9")
-        PrintLine(1, Application.StartupPath + "\" + "BP.wyd")
-        PrintLine(1, Application.StartupPath + "\" + "BP1.wyd")
+        PrintLine(1, Application.StartupPath + "\BP.wyd")
+        PrintLine(1, Application.StartupPath + "\BP1.wyd")
         FileClose(1)
         File.Delete(Application.StartupPath + "\$a1.emf")
         Dim ret As Integer = Shell("""" & Application.StartupPath + "\W98_prt.exe"" " & " """ & Application.StartupPath + "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
@@ -66,8 +66,8 @@ Public Class MILAVAN_Wyniki_Zak
     Private Sub tbPrintW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbPrintW.Click
         FileOpen(1, Application.StartupPath + "\W_KK.txt", OpenMode.Output)
         PrintLine(1, "1, 0.85, 0.4, 0.9")
-        PrintLine(1, Application.StartupPath + "\" + "BP.wyd")
-        PrintLine(1, Application.StartupPath + "\" + "BP1.wyd")
+        PrintLine(1, Application.StartupPath + "\BP.wyd")
+        PrintLine(1, Application.StartupPath + "\BP1.wyd")
         FileClose(1)
         File.Delete(Application.StartupPath + "\$a1.emf")
         Dim ret As Integer = Shell("""" & Application.StartupPath + "\W98_prt.exe"" " & " """ & Application.StartupPath + "\W_KK.txt""", AppWinStyle.Hide, True, 10000)
