@@ -215,7 +215,7 @@ Public Class MILAVAN_Wyniki2
 
     End Sub
 
-    Private Sub Picture2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Picture1.Click
+    Private Sub Picture1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Picture1.Click
 
     End Sub
 
@@ -682,7 +682,7 @@ Public Class MILAVAN_Wyniki2
         ' The file with the same sign as Pozytyw supplies the reaction and M_Rdw; the
         ' opposite-sign file supplies Mp_Rdw. Wyniki_MPrz uses the M value for positive moments
         ' and the Mp value for negative ones.
-        If Pozytyw Then K1 = ("p") Else K1 = "n"
+        If Pozytyw Then K1 = "p" Else K1 = "n"
         Nazwarob = "BP" & Nr_plikuS & K1 & ".dan"
         FileOpen(1, Sciezka & Nazwarob, OpenMode.Input)
         ' The offset grows by four per thickness number: Nr_twzm = 1 gives 2, and Nr_twzm = 3
@@ -780,7 +780,7 @@ Public Class MILAVAN_Wyniki2
         FileClose(1)
 
 
-        If Pozytyw Then K1 = ("p") Else K1 = "n"
+        If Pozytyw Then K1 = "p" Else K1 = "n"
         Nazwarob = "BP" & Nr_plikuS & K1 & ".dan"
         FileOpen(1, Sciezka & Nazwarob, OpenMode.Input)
         Ile_rek = 2 + 4 * (Wybr_t_nr - 1)
@@ -1036,7 +1036,7 @@ Public Class MILAVAN_Wyniki2
     ''' Num is the node index for the moment, and Num2 the support counter for the reaction row.
     ''' </summary>
     Private Sub Warunki2(ByVal Warunek As Integer, ByVal Num As Integer, ByVal Num2 As Integer)
-        Dim Nreszta As Integer = 0
+        Dim Nr_reakcji As Integer = 0
 
         Select Case Warunek
             Case 30
@@ -1058,25 +1058,25 @@ Public Class MILAVAN_Wyniki2
                 kan.WriteLine("3,," & NaszFor(Akty, "##0.0") & ",1,1.6,3.4,1.,0.,0,0,0,400,5")
                 ' The reaction row shifts by one, as in Warunki case 1.
                 If TypPodp(1) = 3 Then
-                    Nreszta = Num2 - 1
+                    Nr_reakcji = Num2 - 1
                 Else
-                    Nreszta = Num2
+                    Nr_reakcji = Num2
                 End If
 
-                If MG_RE(Nreszta, 2) > 0 Then
+                If MG_RE(Nr_reakcji, 2) > 0 Then
                     If MG_SW(Num, 5) < 0 Then
-                        kan.WriteLine(Txt3 & "= (" & Format(Math.Abs(MG_SW(Num, 5)), "##0.00") & " / " & Format(M1, "###0.00") & " + " & Format(MG_RE(Nreszta, 2), "##0.00") & " / " & Format(R1, "###0.00") & ") / 1.25 = ")
+                        kan.WriteLine(Txt3 & "= (" & Format(Math.Abs(MG_SW(Num, 5)), "##0.00") & " / " & Format(M1, "###0.00") & " + " & Format(MG_RE(Nr_reakcji, 2), "##0.00") & " / " & Format(R1, "###0.00") & ") / 1.25 = ")
 
                         kan.WriteLine("3,,,1,1.6,3.4,1.,0.,0,0,0,400,5")
-                        kan.WriteLine(" " & Format(100 * (Math.Abs(MG_SW(Num, 5)) / M1 + MG_RE(Nreszta, 2) / R1) / 1.25, "##0.0") & " %")
-                        MaksWyk = Math.Max(MaksWyk, (Math.Abs(MG_SW(Num, 5)) / M1 + MG_RE(Nreszta, 2) / R1) / 1.25)
+                        kan.WriteLine(" " & Format(100 * (Math.Abs(MG_SW(Num, 5)) / M1 + MG_RE(Nr_reakcji, 2) / R1) / 1.25, "##0.0") & " %")
+                        MaksWyk = Math.Max(MaksWyk, (Math.Abs(MG_SW(Num, 5)) / M1 + MG_RE(Nr_reakcji, 2) / R1) / 1.25)
 
                     Else
-                        kan.WriteLine(Txt3 & "= (" & Format(Math.Abs(MG_SW(Num, 5)), "##0.00") & " / " & Format(M2, "###0.00") & " + " & Format(MG_RE(Nreszta, 2), "##0.00") & " / " & Format(R1, "###0.00") & ") / 1.25 = ")
+                        kan.WriteLine(Txt3 & "= (" & Format(Math.Abs(MG_SW(Num, 5)), "##0.00") & " / " & Format(M2, "###0.00") & " + " & Format(MG_RE(Nr_reakcji, 2), "##0.00") & " / " & Format(R1, "###0.00") & ") / 1.25 = ")
 
                         kan.WriteLine("3,,,1,1.6,3.4,1.,0.,0,0,0,400,5")
-                        kan.WriteLine(" " & Format(100 * (Math.Abs(MG_SW(Num, 5)) / M2 + MG_RE(Nreszta, 2) / R1) / 1.25, "##0.0") & " %")
-                        MaksWyk = Math.Max(MaksWyk, (Math.Abs(MG_SW(Num, 5)) / M2 + MG_RE(Nreszta, 2) / R1) / 1.25)
+                        kan.WriteLine(" " & Format(100 * (Math.Abs(MG_SW(Num, 5)) / M2 + MG_RE(Nr_reakcji, 2) / R1) / 1.25, "##0.0") & " %")
+                        MaksWyk = Math.Max(MaksWyk, (Math.Abs(MG_SW(Num, 5)) / M2 + MG_RE(Nr_reakcji, 2) / R1) / 1.25)
                     End If
                 Else
                     kan.WriteLine(Txt3 & Msgtxt(30))
@@ -1264,11 +1264,9 @@ Public Class MILAVAN_Wyniki2
     ''' of Nr_plus alone. A TypPrzes of 3 adds the *_Rd values to the *_Rdw values of Nr_doda.
     ''' </summary>
     Private Sub Wyniki_Wy()
-        Dim Lisz, Z As Single
+        Dim J_lewe, J_prawe As Single
         Dim Lic1, Lic2 As Integer
-        Dim Lic11, Lic22, M11, M12, M21, M22 As Single
-        Dim K As String
-        K = ""
+        Dim R11, R12, M11, M12, M21, M22 As Single
         If TypPodp(1) = 3 Then Podp_wsp = -1 Else Podp_wsp = 0
 
         kan.WriteLine("3,5.," & NaszFor(Akty, "##0.0") & ",1,3.0,5.5,1.,0.,0,0,0,700,5")
@@ -1281,9 +1279,9 @@ Public Class MILAVAN_Wyniki2
         ReDim M1_W(NP), M2_W(NP), V1_W(NP)
         '_____________________________________________________________________________________
         If TypPodp(1) = 3 Then
-            Numer = "2" & " : " : NumerKK = 2
+            Numer = "2 : " : NumerKK = 2
         Else
-            Numer = "1" & " : " : NumerKK = 1
+            Numer = "1 : " : NumerKK = 1
         End If
 
         Select Case TypPrzes(1)
@@ -1352,11 +1350,11 @@ Public Class MILAVAN_Wyniki2
                 Select Case TypW(i)
                     Case 1
                         Lic1 = Lic1 + 1
-                        Lisz = Jstat(i - 1)
-                        Z = Jstat(i)
+                        J_lewe = Jstat(i - 1)
+                        J_prawe = Jstat(i)
                         ' Adjacent Jstat values within 2 of each other are treated as one section,
                         ' taken from TypPrzes of span Lic1.
-                        If Math.Abs(Lisz - Z) < 2 Then
+                        If Math.Abs(J_lewe - J_prawe) < 2 Then
                             Select Case TypPrzes(Lic1)
                                 Case 1
                                     R1 = RB_Rd : M1 = Mp_Rd : M2 = M_Rd
@@ -1379,23 +1377,23 @@ Public Class MILAVAN_Wyniki2
                             ' This repeats the enclosing If, so inside it the Exit Select always
                             ' runs and leaves Select Case TypW(i). The checks below run only when
                             ' the two adjacent Jstat values differ by 2 or more.
-                            If Math.Abs(Lisz - Z) < 2 Then
+                            If Math.Abs(J_lewe - J_prawe) < 2 Then
                                 Exit Select
                             End If
                         End If
                         If TypPrzes(Lic1 - 1) = 3 Then ' puszka 2 przek
                             If TypSzcze(Lic1 - 1) = 0 Or TypSzcze(Lic1 - 1) = 10 Then
-                                Lisz = Jk(Wybr_t_nr)
+                                J_lewe = Jk(Wybr_t_nr)
                             Else
-                                Z = Z + Jk(Nr_doda(Lic1 - 1))
+                                J_prawe = J_prawe + Jk(Nr_doda(Lic1 - 1))
                             End If
                         End If
                         If TypPrzes(Lic1) = 3 Then
                             If TypSzcze(Lic1) = 0 Or TypSzcze(Lic1) = 20 Then
-                                Z = Jk(Wybr_t_nr)
+                                J_prawe = Jk(Wybr_t_nr)
                             Else
-                                Z = Jk(Wybr_t_nr) + Jk(Nr_doda(Lic1))
-                                Lisz = Lisz + Jk(Nr_doda(Lic1))
+                                J_prawe = Jk(Wybr_t_nr) + Jk(Nr_doda(Lic1))
+                                J_lewe = J_lewe + Jk(Nr_doda(Lic1))
                             End If
                         End If
 
@@ -1553,35 +1551,35 @@ Public Class MILAVAN_Wyniki2
                         Lic1 = Lic1 + 1
                         Select Case TypPrzes(Lic1 - 1)
                             Case 1
-                                Lic11 = RB_Rd : M11 = Mp_Rd : M21 = M_Rd
+                                R11 = RB_Rd : M11 = Mp_Rd : M21 = M_Rd
                             Case 2
                                 Call WartosciWz(Nr_plus(Lic1 - 1))
-                                Lic11 = RB_Rdw : M11 = Mp_Rdw : M21 = M_Rdw
+                                R11 = RB_Rdw : M11 = Mp_Rdw : M21 = M_Rdw
                             Case 3
                                 If TypSzcze(Lic1 - 1) = 0 Or TypSzcze(Lic1 - 1) = 10 Then
-                                    Lic11 = RB_Rd : M11 = Mp_Rd : M21 = M_Rd
+                                    R11 = RB_Rd : M11 = Mp_Rd : M21 = M_Rd
                                 Else
                                     Call WartosciWz(Nr_doda(Lic1 - 1))
-                                    Lic11 = RB_Rd + RB_Rdw : M11 = Mp_Rd + Mp_Rdw : M21 = M_Rd + M_Rdw
+                                    R11 = RB_Rd + RB_Rdw : M11 = Mp_Rd + Mp_Rdw : M21 = M_Rd + M_Rdw
                                 End If
                         End Select
 
                         Select Case TypPrzes(Lic1)
                             Case 1
-                                Lic22 = RB_Rd : M12 = Mp_Rd : M22 = M_Rd
+                                R12 = RB_Rd : M12 = Mp_Rd : M22 = M_Rd
                             Case 2
                                 Call WartosciWz(Nr_plus(Lic1))
-                                Lic22 = RB_Rdw : M12 = Mp_Rdw : M22 = M_Rdw
+                                R12 = RB_Rdw : M12 = Mp_Rdw : M22 = M_Rdw
                             Case 3
                                 If TypSzcze(Lic1) = 0 Or TypSzcze(Lic1) = 20 Then
-                                    Lic22 = RB_Rd : M12 = Mp_Rd : M22 = M_Rd
+                                    R12 = RB_Rd : M12 = Mp_Rd : M22 = M_Rd
                                 Else
                                     Call WartosciWz(Nr_doda(Lic1))
-                                    Lic22 = RB_Rdw + RB_Rd : M12 = Mp_Rdw + Mp_Rd : M22 = M_Rd + M_Rdw
+                                    R12 = RB_Rdw + RB_Rd : M12 = Mp_Rdw + Mp_Rd : M22 = M_Rd + M_Rdw
                                 End If
                         End Select
 
-                        R1 = Lic22 + Lic11
+                        R1 = R12 + R11
                         M1 = M11 + M12
                         M2 = M21 + M22
                         Call Warunki(1, Lic1)
@@ -1727,8 +1725,8 @@ Public Class MILAVAN_Wyniki2
     ''' position shared by every section, starting at 24.
     ''' </summary>
     Private Sub Zapis_W2_dlaW98()
-        Dim Lic1K, Lic2To, Lic2K1, Lic2K2, EE As Single
-        Dim Lic2K As Integer
+        Dim Y_nr, X_kol, Y_x, Y_kod, X_kon As Single
+        Dim Ile_kol As Integer
         Dim FilePath As String
         Dim allLines As String()
         Dim tabtxt As Integer = 0
@@ -1778,57 +1776,57 @@ Public Class MILAVAN_Wyniki2
         ' Each row of the node table holds 14 columns. The width formula 16 + NP·11 + 3 gives 74
         ' for NP = 5 and exactly 173 for NP = 14, so the cap continues the formula.
         If NP > 14 Then
-            EE = 173
-            Lic2K = 14
+            X_kon = 173
+            Ile_kol = 14
         Else
-            EE = 16 + NP * 11 + 3
-            Lic2K = NP
+            X_kon = 16 + NP * 11 + 3
+            Ile_kol = NP
         End If
 
         ' Within the table, node numbers sit at +4, x values at +10 and codes at +16. The grid
         ' lines are at +0, +6, +12 and +18.
-        Lic1K = Akty + 4
-        Lic2K1 = Lic1K + 6
-        Lic2K2 = Lic2K1 + 6
+        Y_nr = Akty + 4
+        Y_x = Y_nr + 6
+        Y_kod = Y_x + 6
         kan.WriteLine("1,3.," & NaszFor(Akty, "##0.0") & ",0")
-        kan.WriteLine("1," & NaszFor(EE, "###0.0") & "," & NaszFor(Akty, "##0.0") & ",1")
+        kan.WriteLine("1," & NaszFor(X_kon, "###0.0") & "," & NaszFor(Akty, "##0.0") & ",1")
         kan.WriteLine("1,3.," & NaszFor(Akty + 6, "##0.0") & ",0")
-        kan.WriteLine("1," & NaszFor(EE, "###0.0") & "," & NaszFor(Akty + 6, "##0.0") & ",1")
+        kan.WriteLine("1," & NaszFor(X_kon, "###0.0") & "," & NaszFor(Akty + 6, "##0.0") & ",1")
         kan.WriteLine("1,3.," & NaszFor(Akty + 12, "##0.0") & ",0")
-        kan.WriteLine("1," & NaszFor(EE, "###0.0") & "," & NaszFor(Akty + 12, "##0.0") & ",1")
+        kan.WriteLine("1," & NaszFor(X_kon, "###0.0") & "," & NaszFor(Akty + 12, "##0.0") & ",1")
         kan.WriteLine("1,3.," & NaszFor(Akty + 18, "##0.0") & ",0")
-        kan.WriteLine("1," & NaszFor(EE, "###0.0") & "," & NaszFor(Akty + 18, "##0.0") & ",1")
+        kan.WriteLine("1," & NaszFor(X_kon, "###0.0") & "," & NaszFor(Akty + 18, "##0.0") & ",1")
 
         kan.WriteLine("1,3.," & NaszFor(Akty, "##0.0") & ",0")
         kan.WriteLine("1,3.," & NaszFor(Akty + 18, "##0.0") & ",1")
-        kan.WriteLine("3,5.," & NaszFor(Lic1K, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
+        kan.WriteLine("3,5.," & NaszFor(Y_nr, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
         kan.WriteLine("węzeł:")
-        kan.WriteLine("3,5.," & NaszFor(Lic2K1, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
+        kan.WriteLine("3,5.," & NaszFor(Y_x, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
         kan.WriteLine("x =")
-        kan.WriteLine("3,5.," & NaszFor(Lic2K2, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
+        kan.WriteLine("3,5.," & NaszFor(Y_kod, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
         kan.WriteLine("Kod")
 
-        For i = 0 To Lic2K - 1
+        For i = 0 To Ile_kol - 1
             ' Column k, counted from 0, has its left border at 19 + 11k, with its number 4 units
             ' and its x value 1 unit to the right. The x value lines up with the code that KodyW
             ' writes at 9 + 11n for node n = k + 1.
-            Lic2To = 19 + i * 11
-            kan.WriteLine("1," & NaszFor(Lic2To, "###0.0") & "," & NaszFor(Akty, "##0.0") & ",0")
-            kan.WriteLine("1," & NaszFor(Lic2To, "###0.0") & "," & NaszFor(Akty + 18, "##0.0") & ",1")
-            Lic2To = Lic2To + 4
-            kan.WriteLine("3," & NaszFor(Lic2To, "##") & "," & NaszFor(Lic1K, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
+            X_kol = 19 + i * 11
+            kan.WriteLine("1," & NaszFor(X_kol, "###0.0") & "," & NaszFor(Akty, "##0.0") & ",0")
+            kan.WriteLine("1," & NaszFor(X_kol, "###0.0") & "," & NaszFor(Akty + 18, "##0.0") & ",1")
+            X_kol = X_kol + 4
+            kan.WriteLine("3," & NaszFor(X_kol, "##") & "," & NaszFor(Y_nr, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
             kan.WriteLine(i + 1)
-            kan.WriteLine("3," & NaszFor(Lic2To - 3, "##") & "," & NaszFor(Lic2K1, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
+            kan.WriteLine("3," & NaszFor(X_kol - 3, "##") & "," & NaszFor(Y_x, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
             ' Coordinates are shown times 1000 and truncated, so 2.3456 prints as 2345. Wspol_W is
             ' zero-based, so node k + 1 reads Wspol_W(k).
             kan.WriteLine(Int(1000 * Wspol_W(i)))
         Next i
 
-        KodyW(1, Lic2K, Lic2K2)
+        KodyW(1, Ile_kol, Y_kod)
 
 
-        kan.WriteLine("1," & NaszFor(EE, "###0.0") & "," & NaszFor(Akty, "##0.0") & ",0")
-        kan.WriteLine("1," & NaszFor(EE, "###0.0") & "," & NaszFor(Akty + 18, "##0.0") & ",1")
+        kan.WriteLine("1," & NaszFor(X_kon, "###0.0") & "," & NaszFor(Akty, "##0.0") & ",0")
+        kan.WriteLine("1," & NaszFor(X_kon, "###0.0") & "," & NaszFor(Akty + 18, "##0.0") & ",1")
         Akty = Akty + 4.3
 
         If NP > 14 Then
@@ -1836,26 +1834,26 @@ Public Class MILAVAN_Wyniki2
 
             kan.WriteLine("15,49.0") 'Dodanie szerokości strony
             Akty = Akty + 16
-            EE = 16 + (NP - 14) * 11 + 3
-            Lic1K = Akty + 4
-            Lic2K1 = Lic1K + 6
-            Lic2K2 = Lic2K1 + 6
+            X_kon = 16 + (NP - 14) * 11 + 3
+            Y_nr = Akty + 4
+            Y_x = Y_nr + 6
+            Y_kod = Y_x + 6
             kan.WriteLine("1,3.," & NaszFor(Akty, "##0.0") & ",0")
-            kan.WriteLine("1," & NaszFor(EE, "###0.0") & "," & NaszFor(Akty, "##0.0") & ",1")
+            kan.WriteLine("1," & NaszFor(X_kon, "###0.0") & "," & NaszFor(Akty, "##0.0") & ",1")
             kan.WriteLine("1,3.," & NaszFor(Akty + 6, "##0.0") & ",0")
-            kan.WriteLine("1," & NaszFor(EE, "###0.0") & "," & NaszFor(Akty + 6, "##0.0") & ",1")
+            kan.WriteLine("1," & NaszFor(X_kon, "###0.0") & "," & NaszFor(Akty + 6, "##0.0") & ",1")
             kan.WriteLine("1,3.," & NaszFor(Akty + 12, "##0.0") & ",0")
-            kan.WriteLine("1," & NaszFor(EE, "###0.0") & "," & NaszFor(Akty + 12, "##0.0") & ",1")
+            kan.WriteLine("1," & NaszFor(X_kon, "###0.0") & "," & NaszFor(Akty + 12, "##0.0") & ",1")
             kan.WriteLine("1,3.," & NaszFor(Akty + 18, "##0.0") & ",0")
-            kan.WriteLine("1," & NaszFor(EE, "###0.0") & "," & NaszFor(Akty + 18, "##0.0") & ",1")
+            kan.WriteLine("1," & NaszFor(X_kon, "###0.0") & "," & NaszFor(Akty + 18, "##0.0") & ",1")
 
             kan.WriteLine("1,3.," & NaszFor(Akty, "##0.0") & ",0")
             kan.WriteLine("1,3.," & NaszFor(Akty + 18, "##0.0") & ",1")
-            kan.WriteLine("3,5.," & NaszFor(Lic1K, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
+            kan.WriteLine("3,5.," & NaszFor(Y_nr, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
             kan.WriteLine("węzeł:")
-            kan.WriteLine("3,5.," & NaszFor(Lic2K1, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
+            kan.WriteLine("3,5.," & NaszFor(Y_x, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
             kan.WriteLine("x =")
-            kan.WriteLine("3,5.," & NaszFor(Lic2K2, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
+            kan.WriteLine("3,5.," & NaszFor(Y_kod, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
             kan.WriteLine("Kod")
 
             kan.WriteLine("1,19.," & NaszFor(Akty, "##0.0") & ",0")
@@ -1863,22 +1861,22 @@ Public Class MILAVAN_Wyniki2
 
 
             For i = 14 To NP - 1
-                Lic2To = 19 + (i - 14) * 11
-                kan.WriteLine("1," & NaszFor(Lic2To, "###0.0") & "," & NaszFor(Akty, "##0.0") & ",0")
-                kan.WriteLine("1," & NaszFor(Lic2To, "###0.0") & "," & NaszFor(Akty + 18, "##0.0") & ",1")
-                Lic2To = Lic2To + 4
-                kan.WriteLine("3," & NaszFor(Lic2To, "##") & "," & NaszFor(Lic1K, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
+                X_kol = 19 + (i - 14) * 11
+                kan.WriteLine("1," & NaszFor(X_kol, "###0.0") & "," & NaszFor(Akty, "##0.0") & ",0")
+                kan.WriteLine("1," & NaszFor(X_kol, "###0.0") & "," & NaszFor(Akty + 18, "##0.0") & ",1")
+                X_kol = X_kol + 4
+                kan.WriteLine("3," & NaszFor(X_kol, "##") & "," & NaszFor(Y_nr, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
                 kan.WriteLine(i + 1)
-                kan.WriteLine("3," & NaszFor(Lic2To - 3, "##") & "," & NaszFor(Lic2K1, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
+                kan.WriteLine("3," & NaszFor(X_kol - 3, "##") & "," & NaszFor(Y_x, "##0.0") & ",1,1.4,3.3,1.,0.,0,0,0,400,5")
                 kan.WriteLine(Int(1000 * Wspol_W(i)))
             Next i
 
             ' KodyW2 does not reset Licz_podp, so the PW entries of nodes 15 and up continue the
             ' numbering left by KodyW. It must run after KodyW.
-            KodyW2(15, NP, Lic2K2)
+            KodyW2(15, NP, Y_kod)
 
-            kan.WriteLine("1," & NaszFor(EE, "###0.0") & "," & NaszFor(Akty, "##0.0") & ",0")
-            kan.WriteLine("1," & NaszFor(EE, "###0.0") & "," & NaszFor(Akty + 18, "##0.0") & ",1")
+            kan.WriteLine("1," & NaszFor(X_kon, "###0.0") & "," & NaszFor(Akty, "##0.0") & ",0")
+            kan.WriteLine("1," & NaszFor(X_kon, "###0.0") & "," & NaszFor(Akty + 18, "##0.0") & ",1")
         End If
 
         Akty = Akty + 24
@@ -1910,13 +1908,13 @@ Public Class MILAVAN_Wyniki2
     ''' Uses the report as it was last generated; it does not call Zapis_W2_dlaW98.
     ''' </summary>
     Private Sub tbEMF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbEMF.Click
-        Dim L1 As Integer
+        Dim Nr_t As Integer
         FileOpen(1, Application.StartupPath & "\W_KK.txt", OpenMode.Output)
         PrintLine(1, "2, 0.85, 0.4, 0.9")
         PrintLine(1, Application.StartupPath & "\BP.wyd")
         PrintLine(1, Application.StartupPath & "\BP1.wyd")
         FileClose(1)
-        L1 = Shell("""" & Application.StartupPath & _
+        Nr_t = Shell("""" & Application.StartupPath & _
                 "\W98_prt.exe""  """ & Application.StartupPath & "\W_KK.txt""", vbHide, True, 10000)
 
 
