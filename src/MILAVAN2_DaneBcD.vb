@@ -14,7 +14,6 @@ Public Class MILAVAN2_DanebcD
                 Label7.Text = "Położenie blachy"
                 Label9.Text = "Gatunek stali"
                 chkCiezWl.Text = "Dodaj ciężar blachy"
-                Label9.Text = "Gatunek stali"
                 rbtPozytyw.Text = "POZYTYW"
                 rbtNegatyw.Text = "NEGATYW"
             Case 1 'angielski

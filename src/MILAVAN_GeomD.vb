@@ -183,7 +183,6 @@ Public Class MILAVAN_GeomD
         '            P o d p o r y / Z a m o c o w a n i a
         ' = = = = = = = = = = = = = = = = = = = = = = = = = = = = = = = = = = = = =
         ' --- Podpora 1 -----------------------
-        Dim uf As String
         Dim g(4), h(4) As Integer
         ' Type 5 at the left end is stored and drawn as 1; type 3 draws nothing there.
         If TypPodp(1) = 5 Then TypPodp(1) = 1       'Korekta Übergangspunkt
@@ -199,8 +198,7 @@ Public Class MILAVAN_GeomD
             Case 2              ' Podpora 1: stala lewa
                 objGrafika.DrawLine(Pisak3, 23, 31, 23, 51)
         End Select
-        uf = "1"
-        objGrafika.DrawString(uf, Cyfry, Brushes.Black, 16, 56)
+        objGrafika.DrawString("1", Cyfry, Brushes.Black, 16, 56)
         ' ----------------------------------------------------
         For i = 2 To Ile_L
             ' LG(i) is the distance from the left end to node i, so LG(Ile_L + 1) is the total

@@ -96,7 +96,7 @@ Partial Public Class MILAVAN_GeomP
 
     Zapisz_B7cfg()
     ObszarRysowania.Save(Application.StartupPath & "/Belka.bmp", ImageFormat.Bmp)
-    ObszarRysowania.Save(Application.StartupPath & "/Belka.png", ImageFormat.Png)  '# 1.41
+    ObszarRysowania.Save(Application.StartupPath & "/Belka.png", ImageFormat.Png)
     Zapisz_GeoP()
     ' This is set to True before the load dialog so that the dialog can clear it to stop the
     ' analysis.
@@ -197,7 +197,7 @@ Partial Public Class MILAVAN_GeomP
   Private Sub Rysuj_belkeP()
 
     Dim i, nr As Integer
-    Dim px, lc, kon As Integer
+    Dim px, lc As Integer
     Dim L0(9) As Single
     objGrafika = Graphics.FromImage(ObszarRysowania)
     objGrafika.Clear(Color.White)
@@ -297,8 +297,8 @@ Partial Public Class MILAVAN_GeomP
     objGrafika.DrawString(Format(Ile_L + 1, ""), Cyfry, Brushes.Black, 925, 57)
 
     ' When the right end is type 3, support Ile_L may not stay type 5 or 6.
-    If TypPodp(Ile_L + 1) = 3 And TypPodp(Ile_L) = 5 Then TypPodp(Ile_L) = 1     '# 1.69
-    If TypPodp(Ile_L + 1) = 3 And TypPodp(Ile_L) = 6 Then TypPodp(Ile_L) = 1     '# 1.70
+    If TypPodp(Ile_L + 1) = 3 And TypPodp(Ile_L) = 5 Then TypPodp(Ile_L) = 1
+    If TypPodp(Ile_L + 1) = 3 And TypPodp(Ile_L) = 6 Then TypPodp(Ile_L) = 1
     objGrafika.Dispose()
     ' Invalidate makes Paint copy the finished bitmap to the form.
     Invalidate()

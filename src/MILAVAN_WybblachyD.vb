@@ -4,7 +4,6 @@ Public Class MILAVAN_WybblachyD
 
     Sub Pokaz_tD()
         Dim i As UInteger
-        Dim NrPlikGr As String
         Dim Linia As String
         Dim NazwaPliku, Katalog As String
         cmbGrubosci.Items.Clear()
@@ -136,7 +135,6 @@ Public Class MILAVAN_WybblachyD
 
         End Select
         Dim NrPlikGr As String
-        Dim Linia As String
         Dim NazwaPliku, Katalog As String
 
         cmbBlachy.Items.Clear()

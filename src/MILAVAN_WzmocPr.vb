@@ -163,22 +163,21 @@ Public Class MILAVAN_WzmocPr
     End Sub
 
     Private Sub btnDalej_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDalej.Click
-        Dim g As UInteger = 0
-        Dim C0 As String, K As String, P0 As String, S0 As String
+        Dim Szczegoly As String, Uwaga As String, Pogrubiono As String, Dodano As String
         Select Case Jezyk
             Case 0
-                C0 = "Określ szczegóły!" : K = "Uwaga" : P0 = "Blacha pogrubiona." : S0 = "Dodana druga warstwa."
+                Szczegoly = "Określ szczegóły!" : Uwaga = "Uwaga" : Pogrubiono = "Blacha pogrubiona." : Dodano = "Dodana druga warstwa."
             Case 1
-                C0 = "Specify details!" : K = "Attention" : P0 = "Thickness increased." : S0 = "Second layer added."
+                Szczegoly = "Specify details!" : Uwaga = "Attention" : Pogrubiono = "Thickness increased." : Dodano = "Second layer added."
             Case 2
-                C0 = "Определи детали!" : K = "Внимание" : P0 = "Лист утолщенный." : S0 = "Добавлено второй слой."
+                Szczegoly = "Определи детали!" : Uwaga = "Внимание" : Pogrubiono = "Лист утолщенный." : Dodano = "Добавлено второй слой."
             Case 3
-                C0 = "Add meg a részleteket!" : K = "Vidgyaz" : P0 = "Erősített lemez." : S0 = "Add hozzá a második réteget."
+                Szczegoly = "Add meg a részleteket!" : Uwaga = "Vidgyaz" : Pogrubiono = "Erősített lemez." : Dodano = "Add hozzá a második réteget."
             Case 4
-                C0 = "Urči detaily!" : K = "Pozor" : P0 = "Zesílený plech." : S0 = "Přidána druhá vrstva."
+                Szczegoly = "Urči detaily!" : Uwaga = "Pozor" : Pogrubiono = "Zesílený plech." : Dodano = "Přidána druhá vrstva."
         End Select
         If Tryb_wzmoc = 3 And Wybop = 0 Then
-            MessageBox.Show(C0, K, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(Szczegoly, Uwaga, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Kontynuacja = False
             Exit Sub
         End If
@@ -187,7 +186,7 @@ Public Class MILAVAN_WzmocPr
         Select Case Tryb_wzmoc
             Case 2
                 If TypDodaW(Nr_prze_edy) > 99 Then
-                    MessageBox.Show(C0, K, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(Szczegoly, Uwaga, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Kontynuacja = False
                     Exit Sub
                 End If
@@ -197,10 +196,10 @@ Public Class MILAVAN_WzmocPr
                     TypPrzes(Nr_prze_edy) = 2
                 End If
                 TypPrzes(Nr_prze_edy) = 2
-                MessageBox.Show(P0, "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show(Pogrubiono, "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Case 3
                 If Wybop = 0 Then
-                    MessageBox.Show(C0, K, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(Szczegoly, Uwaga, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Kontynuacja = False
                     Exit Sub
                 End If
@@ -226,7 +225,7 @@ Public Class MILAVAN_WzmocPr
                         If TypPodp(Nr_prze_edy + 1) = 1 Then TypPodp(Nr_prze_edy + 1) = 6
                 End Select
                 TypPrzes(Nr_prze_edy) = 3
-                MessageBox.Show(S0, "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show(Dodano, "OK", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Select
         Kontynuacja = True
         Me.Close()
