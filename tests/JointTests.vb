@@ -8,8 +8,7 @@ Public Class JointTests
         TypPodp(1) = 1 : TypPodp(2) = Typ : TypPodp(3) = 1 : DoW2Z(2) = 0.5
         TypPrzes(1) = 1 : TypPrzes(2) = 1 : Jy(1) = 300 : Jy(2) = 300
         Ile_qc = 1 : q1c(1) = 2 : q2c(1) = 2 : x1q(1) = 0 : x2q(1) = 10000 : Wspqc(1) = 1
-        Belka_Intrf()
-        BelkaR(1, NP, NL, NR, MG_RR, MG_SW, MG_DS, MG_MP, MG_RE, MG_UG, MG_UGP, MG_MPP)
+        Licz()
         Jezyk = 1 : UwagaS = "ATTENTION" : Ident = "T135 S320" : IdentGr = "1.00" : tt(3) = 1.0 : Wybr_t_nr = 3
         Dim Teksty = File.ReadAllLines(Path.Combine(Application.StartupPath, "Dict", "BP7gb.txt")).Where(Function(s) s.Trim() <> "").ToArray()
         Array.Copy(Teksty, Msgtxt, Teksty.Length)
